@@ -1,0 +1,43 @@
+Imports System
+Imports System.ServiceProcess
+Imports System.Configuration.Install
+Imports System.Web
+Imports System.Runtime.Serialization.Formatters
+Imports System.Runtime.Remoting.Channels
+Imports System.Runtime.Remoting.Channels.Tcp
+Imports System.Runtime.Remoting
+Imports System.Runtime.Remoting.Lifetime
+
+
+Public Class ClassClientRemotingServer
+
+    Public ServerChannel As TcpChannel
+    Public objRemotingClass As New gallelin.pcGuardITCommon.ClassClientRemotingLibrary
+
+    <MTAThread()> _
+    Public Shared Function StartServer(ByRef _Channel As TcpChannel, ByRef objRemotingEventLogClass As gallelin.pcGuardITCommon.ClassClientRemotingLibrary, ByVal strPort As String) As String
+
+
+        Try
+            _Channel = New TcpChannel(CInt(strPort))
+            ChannelServices.RegisterChannel(_Channel)
+        Catch ex As Exception
+        End Try
+
+        RemotingConfiguration.RegisterWellKnownServiceType(GetType(gallelin.pcGuardITCommon.ClassClientRemotingLibrary), "pcGuardITClient", WellKnownObjectMode.Singleton)
+
+
+    End Function
+
+    <MTAThread()> _
+    Public Shared Function StopServer(ByRef channel As TcpChannel, ByRef objRemotingClient As gallelin.pcGuardITCommon.ClassClientRemotingLibrary) As Object
+
+        RemotingServices.Disconnect(objRemotingClient)
+        ChannelServices.UnregisterChannel(channel)
+        System.GC.Collect()
+        System.GC.WaitForPendingFinalizers()
+
+
+    End Function
+
+End Class

@@ -1,0 +1,3 @@
+Partial Public Class UserControlClientOptions
+    Inherits gallelin.UserControlLibrary.UserControlTemplate
+End Class

@@ -1,0 +1,16 @@
+<Serializable()> Public Class ClassNetworkInfo
+    Public NetworkName As String = ""
+    Public IpAddress As String = ""
+    Public IpV6Address As String = ""
+    Public SubnetMask As String = ""
+    Public StandardGateway As String = ""
+    Public DhcpActive As String = ""
+    Public MacAddress As String = ""
+    Public Description As String = ""
+    Public LastConnectDateTime As String = ""
+    Public LastPingSuccessDateTime As String = ""
+    Public LastPingValue As String = ""
+    Public EntryDateTime As String = ""
+    Public UpdateDateTime As String = ""
+    Public ShowPingGraphic As String = ""
+End Class

@@ -1,0 +1,297 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> Partial Class UserControlThemesSelector
+    Inherits gallelin.UserControlLibrary.UserControlTemplate
+
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso Not (components Is Nothing) Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    Private components As System.ComponentModel.IContainer
+
+    'UserControl Design Editor required by the Design Editor.
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(UserControlThemesSelector))
+        Me.LabelSelectTheme = New System.Windows.Forms.Label
+        Me.ComboBoxThemes = New System.Windows.Forms.ComboBox
+        Me.PictureBoxPreview = New System.Windows.Forms.PictureBox
+        Me.LabelPreviewText = New System.Windows.Forms.Label
+        Me.LabelThemeStyleMode = New System.Windows.Forms.Label
+        Me.LabelGrachpic = New System.Windows.Forms.Label
+        Me.LabelThemeInfo = New System.Windows.Forms.Label
+        Me.TextBoxGrachpicValue = New System.Windows.Forms.TextBox
+        Me.TextBoxThemeStyleModeValue = New System.Windows.Forms.TextBox
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox
+        Me.GroupBox1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'LabelSelectTheme
+        '
+        Me.LabelSelectTheme.AccessibleDescription = resources.GetString("LabelSelectTheme.AccessibleDescription")
+        Me.LabelSelectTheme.AccessibleName = resources.GetString("LabelSelectTheme.AccessibleName")
+        Me.LabelSelectTheme.Anchor = CType(resources.GetObject("LabelSelectTheme.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.LabelSelectTheme.AutoSize = CType(resources.GetObject("LabelSelectTheme.AutoSize"), Boolean)
+        Me.LabelSelectTheme.Dock = CType(resources.GetObject("LabelSelectTheme.Dock"), System.Windows.Forms.DockStyle)
+        Me.LabelSelectTheme.Enabled = CType(resources.GetObject("LabelSelectTheme.Enabled"), Boolean)
+        Me.LabelSelectTheme.Font = CType(resources.GetObject("LabelSelectTheme.Font"), System.Drawing.Font)
+        Me.LabelSelectTheme.Image = CType(resources.GetObject("LabelSelectTheme.Image"), System.Drawing.Image)
+        Me.LabelSelectTheme.ImageAlign = CType(resources.GetObject("LabelSelectTheme.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.LabelSelectTheme.ImageIndex = CType(resources.GetObject("LabelSelectTheme.ImageIndex"), Integer)
+        Me.LabelSelectTheme.ImeMode = CType(resources.GetObject("LabelSelectTheme.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.LabelSelectTheme.Location = CType(resources.GetObject("LabelSelectTheme.Location"), System.Drawing.Point)
+        Me.LabelSelectTheme.Name = "LabelSelectTheme"
+        Me.LabelSelectTheme.RightToLeft = CType(resources.GetObject("LabelSelectTheme.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.LabelSelectTheme.Size = CType(resources.GetObject("LabelSelectTheme.Size"), System.Drawing.Size)
+        Me.LabelSelectTheme.TabIndex = CType(resources.GetObject("LabelSelectTheme.TabIndex"), Integer)
+        Me.LabelSelectTheme.Text = resources.GetString("LabelSelectTheme.Text")
+        Me.LabelSelectTheme.TextAlign = CType(resources.GetObject("LabelSelectTheme.TextAlign"), System.Drawing.ContentAlignment)
+        Me.LabelSelectTheme.Visible = CType(resources.GetObject("LabelSelectTheme.Visible"), Boolean)
+        '
+        'ComboBoxThemes
+        '
+        Me.ComboBoxThemes.AccessibleDescription = resources.GetString("ComboBoxThemes.AccessibleDescription")
+        Me.ComboBoxThemes.AccessibleName = resources.GetString("ComboBoxThemes.AccessibleName")
+        Me.ComboBoxThemes.Anchor = CType(resources.GetObject("ComboBoxThemes.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.ComboBoxThemes.BackgroundImage = CType(resources.GetObject("ComboBoxThemes.BackgroundImage"), System.Drawing.Image)
+        Me.ComboBoxThemes.Dock = CType(resources.GetObject("ComboBoxThemes.Dock"), System.Windows.Forms.DockStyle)
+        Me.ComboBoxThemes.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ComboBoxThemes.Enabled = CType(resources.GetObject("ComboBoxThemes.Enabled"), Boolean)
+        Me.ComboBoxThemes.Font = CType(resources.GetObject("ComboBoxThemes.Font"), System.Drawing.Font)
+        Me.ComboBoxThemes.ImeMode = CType(resources.GetObject("ComboBoxThemes.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.ComboBoxThemes.IntegralHeight = CType(resources.GetObject("ComboBoxThemes.IntegralHeight"), Boolean)
+        Me.ComboBoxThemes.ItemHeight = CType(resources.GetObject("ComboBoxThemes.ItemHeight"), Integer)
+        Me.ComboBoxThemes.Location = CType(resources.GetObject("ComboBoxThemes.Location"), System.Drawing.Point)
+        Me.ComboBoxThemes.MaxDropDownItems = CType(resources.GetObject("ComboBoxThemes.MaxDropDownItems"), Integer)
+        Me.ComboBoxThemes.MaxLength = CType(resources.GetObject("ComboBoxThemes.MaxLength"), Integer)
+        Me.ComboBoxThemes.Name = "ComboBoxThemes"
+        Me.ComboBoxThemes.RightToLeft = CType(resources.GetObject("ComboBoxThemes.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.ComboBoxThemes.Size = CType(resources.GetObject("ComboBoxThemes.Size"), System.Drawing.Size)
+        Me.ComboBoxThemes.TabIndex = CType(resources.GetObject("ComboBoxThemes.TabIndex"), Integer)
+        Me.ComboBoxThemes.Text = resources.GetString("ComboBoxThemes.Text")
+        Me.ComboBoxThemes.Visible = CType(resources.GetObject("ComboBoxThemes.Visible"), Boolean)
+        '
+        'PictureBoxPreview
+        '
+        Me.PictureBoxPreview.AccessibleDescription = resources.GetString("PictureBoxPreview.AccessibleDescription")
+        Me.PictureBoxPreview.AccessibleName = resources.GetString("PictureBoxPreview.AccessibleName")
+        Me.PictureBoxPreview.Anchor = CType(resources.GetObject("PictureBoxPreview.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.PictureBoxPreview.BackColor = System.Drawing.SystemColors.ControlDark
+        Me.PictureBoxPreview.BackgroundImage = CType(resources.GetObject("PictureBoxPreview.BackgroundImage"), System.Drawing.Image)
+        Me.PictureBoxPreview.Dock = CType(resources.GetObject("PictureBoxPreview.Dock"), System.Windows.Forms.DockStyle)
+        Me.PictureBoxPreview.Enabled = CType(resources.GetObject("PictureBoxPreview.Enabled"), Boolean)
+        Me.PictureBoxPreview.Font = CType(resources.GetObject("PictureBoxPreview.Font"), System.Drawing.Font)
+        Me.PictureBoxPreview.Image = CType(resources.GetObject("PictureBoxPreview.Image"), System.Drawing.Image)
+        Me.PictureBoxPreview.ImeMode = CType(resources.GetObject("PictureBoxPreview.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.PictureBoxPreview.Location = CType(resources.GetObject("PictureBoxPreview.Location"), System.Drawing.Point)
+        Me.PictureBoxPreview.Name = "PictureBoxPreview"
+        Me.PictureBoxPreview.RightToLeft = CType(resources.GetObject("PictureBoxPreview.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.PictureBoxPreview.Size = CType(resources.GetObject("PictureBoxPreview.Size"), System.Drawing.Size)
+        Me.PictureBoxPreview.SizeMode = CType(resources.GetObject("PictureBoxPreview.SizeMode"), System.Windows.Forms.PictureBoxSizeMode)
+        Me.PictureBoxPreview.TabIndex = CType(resources.GetObject("PictureBoxPreview.TabIndex"), Integer)
+        Me.PictureBoxPreview.TabStop = False
+        Me.PictureBoxPreview.Text = resources.GetString("PictureBoxPreview.Text")
+        Me.PictureBoxPreview.Visible = CType(resources.GetObject("PictureBoxPreview.Visible"), Boolean)
+        '
+        'LabelPreviewText
+        '
+        Me.LabelPreviewText.AccessibleDescription = resources.GetString("LabelPreviewText.AccessibleDescription")
+        Me.LabelPreviewText.AccessibleName = resources.GetString("LabelPreviewText.AccessibleName")
+        Me.LabelPreviewText.Anchor = CType(resources.GetObject("LabelPreviewText.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.LabelPreviewText.AutoSize = CType(resources.GetObject("LabelPreviewText.AutoSize"), Boolean)
+        Me.LabelPreviewText.Dock = CType(resources.GetObject("LabelPreviewText.Dock"), System.Windows.Forms.DockStyle)
+        Me.LabelPreviewText.Enabled = CType(resources.GetObject("LabelPreviewText.Enabled"), Boolean)
+        Me.LabelPreviewText.Font = CType(resources.GetObject("LabelPreviewText.Font"), System.Drawing.Font)
+        Me.LabelPreviewText.Image = CType(resources.GetObject("LabelPreviewText.Image"), System.Drawing.Image)
+        Me.LabelPreviewText.ImageAlign = CType(resources.GetObject("LabelPreviewText.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.LabelPreviewText.ImageIndex = CType(resources.GetObject("LabelPreviewText.ImageIndex"), Integer)
+        Me.LabelPreviewText.ImeMode = CType(resources.GetObject("LabelPreviewText.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.LabelPreviewText.Location = CType(resources.GetObject("LabelPreviewText.Location"), System.Drawing.Point)
+        Me.LabelPreviewText.Name = "LabelPreviewText"
+        Me.LabelPreviewText.RightToLeft = CType(resources.GetObject("LabelPreviewText.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.LabelPreviewText.Size = CType(resources.GetObject("LabelPreviewText.Size"), System.Drawing.Size)
+        Me.LabelPreviewText.TabIndex = CType(resources.GetObject("LabelPreviewText.TabIndex"), Integer)
+        Me.LabelPreviewText.Text = resources.GetString("LabelPreviewText.Text")
+        Me.LabelPreviewText.TextAlign = CType(resources.GetObject("LabelPreviewText.TextAlign"), System.Drawing.ContentAlignment)
+        Me.LabelPreviewText.Visible = CType(resources.GetObject("LabelPreviewText.Visible"), Boolean)
+        '
+        'LabelThemeStyleMode
+        '
+        Me.LabelThemeStyleMode.AccessibleDescription = resources.GetString("LabelThemeStyleMode.AccessibleDescription")
+        Me.LabelThemeStyleMode.AccessibleName = resources.GetString("LabelThemeStyleMode.AccessibleName")
+        Me.LabelThemeStyleMode.Anchor = CType(resources.GetObject("LabelThemeStyleMode.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.LabelThemeStyleMode.AutoSize = CType(resources.GetObject("LabelThemeStyleMode.AutoSize"), Boolean)
+        Me.LabelThemeStyleMode.Dock = CType(resources.GetObject("LabelThemeStyleMode.Dock"), System.Windows.Forms.DockStyle)
+        Me.LabelThemeStyleMode.Enabled = CType(resources.GetObject("LabelThemeStyleMode.Enabled"), Boolean)
+        Me.LabelThemeStyleMode.Font = CType(resources.GetObject("LabelThemeStyleMode.Font"), System.Drawing.Font)
+        Me.LabelThemeStyleMode.Image = CType(resources.GetObject("LabelThemeStyleMode.Image"), System.Drawing.Image)
+        Me.LabelThemeStyleMode.ImageAlign = CType(resources.GetObject("LabelThemeStyleMode.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.LabelThemeStyleMode.ImageIndex = CType(resources.GetObject("LabelThemeStyleMode.ImageIndex"), Integer)
+        Me.LabelThemeStyleMode.ImeMode = CType(resources.GetObject("LabelThemeStyleMode.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.LabelThemeStyleMode.Location = CType(resources.GetObject("LabelThemeStyleMode.Location"), System.Drawing.Point)
+        Me.LabelThemeStyleMode.Name = "LabelThemeStyleMode"
+        Me.LabelThemeStyleMode.RightToLeft = CType(resources.GetObject("LabelThemeStyleMode.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.LabelThemeStyleMode.Size = CType(resources.GetObject("LabelThemeStyleMode.Size"), System.Drawing.Size)
+        Me.LabelThemeStyleMode.TabIndex = CType(resources.GetObject("LabelThemeStyleMode.TabIndex"), Integer)
+        Me.LabelThemeStyleMode.Text = resources.GetString("LabelThemeStyleMode.Text")
+        Me.LabelThemeStyleMode.TextAlign = CType(resources.GetObject("LabelThemeStyleMode.TextAlign"), System.Drawing.ContentAlignment)
+        Me.LabelThemeStyleMode.Visible = CType(resources.GetObject("LabelThemeStyleMode.Visible"), Boolean)
+        '
+        'LabelGrachpic
+        '
+        Me.LabelGrachpic.AccessibleDescription = resources.GetString("LabelGrachpic.AccessibleDescription")
+        Me.LabelGrachpic.AccessibleName = resources.GetString("LabelGrachpic.AccessibleName")
+        Me.LabelGrachpic.Anchor = CType(resources.GetObject("LabelGrachpic.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.LabelGrachpic.AutoSize = CType(resources.GetObject("LabelGrachpic.AutoSize"), Boolean)
+        Me.LabelGrachpic.Dock = CType(resources.GetObject("LabelGrachpic.Dock"), System.Windows.Forms.DockStyle)
+        Me.LabelGrachpic.Enabled = CType(resources.GetObject("LabelGrachpic.Enabled"), Boolean)
+        Me.LabelGrachpic.Font = CType(resources.GetObject("LabelGrachpic.Font"), System.Drawing.Font)
+        Me.LabelGrachpic.Image = CType(resources.GetObject("LabelGrachpic.Image"), System.Drawing.Image)
+        Me.LabelGrachpic.ImageAlign = CType(resources.GetObject("LabelGrachpic.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.LabelGrachpic.ImageIndex = CType(resources.GetObject("LabelGrachpic.ImageIndex"), Integer)
+        Me.LabelGrachpic.ImeMode = CType(resources.GetObject("LabelGrachpic.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.LabelGrachpic.Location = CType(resources.GetObject("LabelGrachpic.Location"), System.Drawing.Point)
+        Me.LabelGrachpic.Name = "LabelGrachpic"
+        Me.LabelGrachpic.RightToLeft = CType(resources.GetObject("LabelGrachpic.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.LabelGrachpic.Size = CType(resources.GetObject("LabelGrachpic.Size"), System.Drawing.Size)
+        Me.LabelGrachpic.TabIndex = CType(resources.GetObject("LabelGrachpic.TabIndex"), Integer)
+        Me.LabelGrachpic.Text = resources.GetString("LabelGrachpic.Text")
+        Me.LabelGrachpic.TextAlign = CType(resources.GetObject("LabelGrachpic.TextAlign"), System.Drawing.ContentAlignment)
+        Me.LabelGrachpic.Visible = CType(resources.GetObject("LabelGrachpic.Visible"), Boolean)
+        '
+        'LabelThemeInfo
+        '
+        Me.LabelThemeInfo.AccessibleDescription = resources.GetString("LabelThemeInfo.AccessibleDescription")
+        Me.LabelThemeInfo.AccessibleName = resources.GetString("LabelThemeInfo.AccessibleName")
+        Me.LabelThemeInfo.Anchor = CType(resources.GetObject("LabelThemeInfo.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.LabelThemeInfo.AutoSize = CType(resources.GetObject("LabelThemeInfo.AutoSize"), Boolean)
+        Me.LabelThemeInfo.Dock = CType(resources.GetObject("LabelThemeInfo.Dock"), System.Windows.Forms.DockStyle)
+        Me.LabelThemeInfo.Enabled = CType(resources.GetObject("LabelThemeInfo.Enabled"), Boolean)
+        Me.LabelThemeInfo.Font = CType(resources.GetObject("LabelThemeInfo.Font"), System.Drawing.Font)
+        Me.LabelThemeInfo.Image = CType(resources.GetObject("LabelThemeInfo.Image"), System.Drawing.Image)
+        Me.LabelThemeInfo.ImageAlign = CType(resources.GetObject("LabelThemeInfo.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.LabelThemeInfo.ImageIndex = CType(resources.GetObject("LabelThemeInfo.ImageIndex"), Integer)
+        Me.LabelThemeInfo.ImeMode = CType(resources.GetObject("LabelThemeInfo.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.LabelThemeInfo.Location = CType(resources.GetObject("LabelThemeInfo.Location"), System.Drawing.Point)
+        Me.LabelThemeInfo.Name = "LabelThemeInfo"
+        Me.LabelThemeInfo.RightToLeft = CType(resources.GetObject("LabelThemeInfo.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.LabelThemeInfo.Size = CType(resources.GetObject("LabelThemeInfo.Size"), System.Drawing.Size)
+        Me.LabelThemeInfo.TabIndex = CType(resources.GetObject("LabelThemeInfo.TabIndex"), Integer)
+        Me.LabelThemeInfo.Text = resources.GetString("LabelThemeInfo.Text")
+        Me.LabelThemeInfo.TextAlign = CType(resources.GetObject("LabelThemeInfo.TextAlign"), System.Drawing.ContentAlignment)
+        Me.LabelThemeInfo.Visible = CType(resources.GetObject("LabelThemeInfo.Visible"), Boolean)
+        '
+        'TextBoxGrachpicValue
+        '
+        Me.TextBoxGrachpicValue.AccessibleDescription = resources.GetString("TextBoxGrachpicValue.AccessibleDescription")
+        Me.TextBoxGrachpicValue.AccessibleName = resources.GetString("TextBoxGrachpicValue.AccessibleName")
+        Me.TextBoxGrachpicValue.Anchor = CType(resources.GetObject("TextBoxGrachpicValue.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxGrachpicValue.AutoSize = CType(resources.GetObject("TextBoxGrachpicValue.AutoSize"), Boolean)
+        Me.TextBoxGrachpicValue.BackColor = System.Drawing.Color.White
+        Me.TextBoxGrachpicValue.BackgroundImage = CType(resources.GetObject("TextBoxGrachpicValue.BackgroundImage"), System.Drawing.Image)
+        Me.TextBoxGrachpicValue.Dock = CType(resources.GetObject("TextBoxGrachpicValue.Dock"), System.Windows.Forms.DockStyle)
+        Me.TextBoxGrachpicValue.Enabled = CType(resources.GetObject("TextBoxGrachpicValue.Enabled"), Boolean)
+        Me.TextBoxGrachpicValue.Font = CType(resources.GetObject("TextBoxGrachpicValue.Font"), System.Drawing.Font)
+        Me.TextBoxGrachpicValue.ImeMode = CType(resources.GetObject("TextBoxGrachpicValue.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.TextBoxGrachpicValue.Location = CType(resources.GetObject("TextBoxGrachpicValue.Location"), System.Drawing.Point)
+        Me.TextBoxGrachpicValue.MaxLength = CType(resources.GetObject("TextBoxGrachpicValue.MaxLength"), Integer)
+        Me.TextBoxGrachpicValue.Multiline = CType(resources.GetObject("TextBoxGrachpicValue.Multiline"), Boolean)
+        Me.TextBoxGrachpicValue.Name = "TextBoxGrachpicValue"
+        Me.TextBoxGrachpicValue.PasswordChar = CType(resources.GetObject("TextBoxGrachpicValue.PasswordChar"), Char)
+        Me.TextBoxGrachpicValue.RightToLeft = CType(resources.GetObject("TextBoxGrachpicValue.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.TextBoxGrachpicValue.ScrollBars = CType(resources.GetObject("TextBoxGrachpicValue.ScrollBars"), System.Windows.Forms.ScrollBars)
+        Me.TextBoxGrachpicValue.Size = CType(resources.GetObject("TextBoxGrachpicValue.Size"), System.Drawing.Size)
+        Me.TextBoxGrachpicValue.TabIndex = CType(resources.GetObject("TextBoxGrachpicValue.TabIndex"), Integer)
+        Me.TextBoxGrachpicValue.Text = resources.GetString("TextBoxGrachpicValue.Text")
+        Me.TextBoxGrachpicValue.TextAlign = CType(resources.GetObject("TextBoxGrachpicValue.TextAlign"), System.Windows.Forms.HorizontalAlignment)
+        Me.TextBoxGrachpicValue.Visible = CType(resources.GetObject("TextBoxGrachpicValue.Visible"), Boolean)
+        Me.TextBoxGrachpicValue.WordWrap = CType(resources.GetObject("TextBoxGrachpicValue.WordWrap"), Boolean)
+        '
+        'TextBoxThemeStyleModeValue
+        '
+        Me.TextBoxThemeStyleModeValue.AccessibleDescription = resources.GetString("TextBoxThemeStyleModeValue.AccessibleDescription")
+        Me.TextBoxThemeStyleModeValue.AccessibleName = resources.GetString("TextBoxThemeStyleModeValue.AccessibleName")
+        Me.TextBoxThemeStyleModeValue.Anchor = CType(resources.GetObject("TextBoxThemeStyleModeValue.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxThemeStyleModeValue.AutoSize = CType(resources.GetObject("TextBoxThemeStyleModeValue.AutoSize"), Boolean)
+        Me.TextBoxThemeStyleModeValue.BackColor = System.Drawing.Color.White
+        Me.TextBoxThemeStyleModeValue.BackgroundImage = CType(resources.GetObject("TextBoxThemeStyleModeValue.BackgroundImage"), System.Drawing.Image)
+        Me.TextBoxThemeStyleModeValue.Dock = CType(resources.GetObject("TextBoxThemeStyleModeValue.Dock"), System.Windows.Forms.DockStyle)
+        Me.TextBoxThemeStyleModeValue.Enabled = CType(resources.GetObject("TextBoxThemeStyleModeValue.Enabled"), Boolean)
+        Me.TextBoxThemeStyleModeValue.Font = CType(resources.GetObject("TextBoxThemeStyleModeValue.Font"), System.Drawing.Font)
+        Me.TextBoxThemeStyleModeValue.ImeMode = CType(resources.GetObject("TextBoxThemeStyleModeValue.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.TextBoxThemeStyleModeValue.Location = CType(resources.GetObject("TextBoxThemeStyleModeValue.Location"), System.Drawing.Point)
+        Me.TextBoxThemeStyleModeValue.MaxLength = CType(resources.GetObject("TextBoxThemeStyleModeValue.MaxLength"), Integer)
+        Me.TextBoxThemeStyleModeValue.Multiline = CType(resources.GetObject("TextBoxThemeStyleModeValue.Multiline"), Boolean)
+        Me.TextBoxThemeStyleModeValue.Name = "TextBoxThemeStyleModeValue"
+        Me.TextBoxThemeStyleModeValue.PasswordChar = CType(resources.GetObject("TextBoxThemeStyleModeValue.PasswordChar"), Char)
+        Me.TextBoxThemeStyleModeValue.RightToLeft = CType(resources.GetObject("TextBoxThemeStyleModeValue.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.TextBoxThemeStyleModeValue.ScrollBars = CType(resources.GetObject("TextBoxThemeStyleModeValue.ScrollBars"), System.Windows.Forms.ScrollBars)
+        Me.TextBoxThemeStyleModeValue.Size = CType(resources.GetObject("TextBoxThemeStyleModeValue.Size"), System.Drawing.Size)
+        Me.TextBoxThemeStyleModeValue.TabIndex = CType(resources.GetObject("TextBoxThemeStyleModeValue.TabIndex"), Integer)
+        Me.TextBoxThemeStyleModeValue.Text = resources.GetString("TextBoxThemeStyleModeValue.Text")
+        Me.TextBoxThemeStyleModeValue.TextAlign = CType(resources.GetObject("TextBoxThemeStyleModeValue.TextAlign"), System.Windows.Forms.HorizontalAlignment)
+        Me.TextBoxThemeStyleModeValue.Visible = CType(resources.GetObject("TextBoxThemeStyleModeValue.Visible"), Boolean)
+        Me.TextBoxThemeStyleModeValue.WordWrap = CType(resources.GetObject("TextBoxThemeStyleModeValue.WordWrap"), Boolean)
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.AccessibleDescription = resources.GetString("GroupBox1.AccessibleDescription")
+        Me.GroupBox1.AccessibleName = resources.GetString("GroupBox1.AccessibleName")
+        Me.GroupBox1.Anchor = CType(resources.GetObject("GroupBox1.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.GroupBox1.BackgroundImage = CType(resources.GetObject("GroupBox1.BackgroundImage"), System.Drawing.Image)
+        Me.GroupBox1.Controls.Add(Me.LabelThemeInfo)
+        Me.GroupBox1.Dock = CType(resources.GetObject("GroupBox1.Dock"), System.Windows.Forms.DockStyle)
+        Me.GroupBox1.Enabled = CType(resources.GetObject("GroupBox1.Enabled"), Boolean)
+        Me.GroupBox1.Font = CType(resources.GetObject("GroupBox1.Font"), System.Drawing.Font)
+        Me.GroupBox1.ImeMode = CType(resources.GetObject("GroupBox1.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.GroupBox1.Location = CType(resources.GetObject("GroupBox1.Location"), System.Drawing.Point)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.RightToLeft = CType(resources.GetObject("GroupBox1.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.GroupBox1.Size = CType(resources.GetObject("GroupBox1.Size"), System.Drawing.Size)
+        Me.GroupBox1.TabIndex = CType(resources.GetObject("GroupBox1.TabIndex"), Integer)
+        Me.GroupBox1.TabStop = False
+        Me.GroupBox1.Text = resources.GetString("GroupBox1.Text")
+        Me.GroupBox1.Visible = CType(resources.GetObject("GroupBox1.Visible"), Boolean)
+        '
+        'UserControlThemesSelector
+        '
+        Me.AccessibleDescription = resources.GetString("$this.AccessibleDescription")
+        Me.AccessibleName = resources.GetString("$this.AccessibleName")
+        Me.AutoScroll = CType(resources.GetObject("$this.AutoScroll"), Boolean)
+        Me.AutoScrollMargin = CType(resources.GetObject("$this.AutoScrollMargin"), System.Drawing.Size)
+        Me.AutoScrollMinSize = CType(resources.GetObject("$this.AutoScrollMinSize"), System.Drawing.Size)
+        Me.BackgroundImage = CType(resources.GetObject("$this.BackgroundImage"), System.Drawing.Image)
+        Me.Controls.Add(Me.GroupBox1)
+        Me.Controls.Add(Me.TextBoxThemeStyleModeValue)
+        Me.Controls.Add(Me.TextBoxGrachpicValue)
+        Me.Controls.Add(Me.LabelPreviewText)
+        Me.Controls.Add(Me.PictureBoxPreview)
+        Me.Controls.Add(Me.ComboBoxThemes)
+        Me.Controls.Add(Me.LabelSelectTheme)
+        Me.Controls.Add(Me.LabelThemeStyleMode)
+        Me.Controls.Add(Me.LabelGrachpic)
+        Me.Description = resources.GetString("$this.Description")
+        Me.DisplayName = resources.GetString("$this.DisplayName")
+        Me.Enabled = CType(resources.GetObject("$this.Enabled"), Boolean)
+        Me.Font = CType(resources.GetObject("$this.Font"), System.Drawing.Font)
+        Me.ImeMode = CType(resources.GetObject("$this.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.Location = CType(resources.GetObject("$this.Location"), System.Drawing.Point)
+        Me.Name = "UserControlThemesSelector"
+        Me.RightToLeft = CType(resources.GetObject("$this.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.Size = CType(resources.GetObject("$this.Size"), System.Drawing.Size)
+        Me.GroupBox1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Friend WithEvents LabelSelectTheme As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxThemes As System.Windows.Forms.ComboBox
+    Friend WithEvents PictureBoxPreview As System.Windows.Forms.PictureBox
+    Friend WithEvents LabelPreviewText As System.Windows.Forms.Label
+    Friend WithEvents LabelGrachpic As System.Windows.Forms.Label
+    Friend WithEvents LabelThemeInfo As System.Windows.Forms.Label
+    Friend WithEvents LabelThemeStyleMode As System.Windows.Forms.Label
+    Friend WithEvents TextBoxGrachpicValue As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxThemeStyleModeValue As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+End Class
