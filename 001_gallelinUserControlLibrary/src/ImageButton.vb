@@ -87,6 +87,14 @@ End Property
 Public Enum Mode
     System
     User
+    ' The callers' other names: a plain button, or the image label.
+    Standard = System
+    GDI = System
+    UserDefined = User
+    Enhanced = User
+    Textured = User
+    Graphic = User
+    Alphablended = User
 End Enum
 Public Property GraphicsMode() As Mode
     Get

@@ -223,7 +223,8 @@ Public Class ClassThemeLibrary
         Dim bmImage As Bitmap = Nothing
 
         Try
-            bmImage = New Bitmap(strFileNameAndPath)
+            ' Bitmap takes no backslash paths under Mono: they are turned into forward slashes.
+            bmImage = New Bitmap(strFileNameAndPath.Replace("\"c, "/"c))
         Catch exc As Exception
 
         End Try
