@@ -33,7 +33,8 @@ Public Class ClassClientRemotingServer
     Public Shared Function StopServer(ByRef channel As TcpChannel, ByRef objRemotingClient As gallelin.pcGuardITCommon.ClassClientRemotingLibrary) As Object
 
         RemotingServices.Disconnect(objRemotingClient)
-        ChannelServices.UnregisterChannel(channel)
+        ' The first start has no channel yet to unregister.
+        If channel IsNot Nothing Then ChannelServices.UnregisterChannel(channel)
         System.GC.Collect()
         System.GC.WaitForPendingFinalizers()
 

@@ -618,7 +618,7 @@ Public Class PcGuardIT
 
         g.DrawString("CPU", FontTicker, BrushGray, 2, 2)
 
-        bmp.Save(Application.StartupPath & "\Temp\CpuRaster.gif", System.Drawing.Imaging.ImageFormat.Gif)
+        bmp.Save((Application.StartupPath & "\Temp\CpuRaster.gif").Replace("\", "/"), System.Drawing.Imaging.ImageFormat.Gif)
         bmp.Dispose()
     End Sub
 
@@ -671,7 +671,7 @@ Public Class PcGuardIT
 
         g.DrawString("MEM", FontTicker, BrushGray, 1, 2)
 
-        bmp.Save(Application.StartupPath & "\Temp\MemRaster.gif", System.Drawing.Imaging.ImageFormat.Gif)
+        bmp.Save((Application.StartupPath & "\Temp\MemRaster.gif").Replace("\", "/"), System.Drawing.Imaging.ImageFormat.Gif)
         bmp.Dispose()
 
     End Sub
