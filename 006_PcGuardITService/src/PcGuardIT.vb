@@ -450,6 +450,8 @@ Public Class PcGuardIT
 
                 ' The handler is keyed by the log name. ShutDownService and GenerateMail look
                 ' it up by LogFileName, so the two must stay equal.
+                ' The filter is keyed with the settings' user-name option, so they come first.
+                objClassEventLogEventHandler.pcGuardITProperties = _clsProperties
                 objClassEventLogEventHandler.CreatEventLogHandler(l.Log.ToString)
                 Try
                     collClassEventLogEventHandler.Add(objClassEventLogEventHandler, l.Log.ToString)

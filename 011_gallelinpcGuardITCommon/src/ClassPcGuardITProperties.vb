@@ -332,7 +332,7 @@
             Me.MailSmtpPass = strMailSmtpPass
             Me.LogTimeToSend = _tmpClsProperties.LogTimeToSend
             Me.LogSendEveryDay = _tmpClsProperties.LogSendEveryDay
-            Me.LogSendDays = _strLogSendDays
+            Me.LogSendDays = _tmpClsProperties.LogSendDays
             Me.GuiUseEffects = _tmpClsProperties.GuiUseEffects
             Me.UserNameForEventLogFilter = _tmpClsProperties.UserNameForEventLogFilter
             Me.EnterpriseServerIp = _tmpClsProperties.EnterpriseServerIp
