@@ -20,7 +20,7 @@ Public Class ServiceRun
     Public Sub New()
         For Each strFile As String In Directory.GetFiles(Folder, "*", SearchOption.AllDirectories)
             Dim strRelative As String = strFile.Substring(Folder.Length + 1)
-            If strRelative.StartsWith("Temp") OrElse strRelative = "mono-service.exe" OrElse strRelative.StartsWith("pcGuardIT.Properties") Then Continue For
+            If strRelative.StartsWith("Temp") OrElse strRelative = "mono-service.exe" OrElse strRelative.StartsWith("pcGuardIT.Properties") OrElse strRelative.EndsWith(".db") Then Continue For
             Directory.CreateDirectory(Path.GetDirectoryName(Path.Combine(AppFolder, strRelative)))
             File.Copy(strFile, Path.Combine(AppFolder, strRelative))
         Next
@@ -116,8 +116,39 @@ Public Class ServiceRun
         Return WaitFor(Function() ServiceEntries().Any(Function(e) e.Contains(strText)), iSeconds)
     End Function
 
+    Private _server As Process
+
+    ''' <summary>Starts the enterprise server of this folder on a free port, with a new database made from the shipped schema.</summary>
+    Public Function StartEnterpriseServer() As Integer
+        Dim iPort As Integer = FreePort()
+        Shell("cd '" & AppFolder & "' && sqlite3 pcGuardIT.db < pcGuardIT.Database.sql")
+        Dim strConfig As String = AppFile("pcGuardITEnterpriseServer.exe.config")
+        File.WriteAllText(strConfig, File.ReadAllText(strConfig).Replace("value=""15121""", "value=""" & iPort & """"))
+        Dim psi As New ProcessStartInfo("mono", "pcGuardITEnterpriseServer.exe")
+        psi.UseShellExecute = False
+        psi.RedirectStandardOutput = True
+        psi.WorkingDirectory = AppFolder
+        _server = Process.Start(psi)
+        _server.StandardOutput.ReadLine()
+        Return iPort
+    End Function
+
+    ''' <summary>Rows of a query on the enterprise database, columns joined by "|".</summary>
+    Public Function Query(ByVal strSql As String) As String()
+        Dim psi As New ProcessStartInfo("sqlite3", "pcGuardIT.db """ & strSql & """")
+        psi.UseShellExecute = False
+        psi.RedirectStandardOutput = True
+        psi.WorkingDirectory = AppFolder
+        Using p As Process = Process.Start(psi)
+            Dim strOut As String = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return strOut.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+        End Using
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         [Stop]()
+        If _server IsNot Nothing Then _server.Kill()
         Directory.Delete(AppFolder, True)
         Directory.Delete(LogFolder, True)
     End Sub

@@ -196,6 +196,28 @@ Public Class ServiceTests
     End Sub
 
     <Fact>
+    Public Sub EnterpriseServerGetsTheClientItsAdaptersAndItsEvents()
+        Using run As New ServiceRun
+            Dim clsProperties As ClassPcGuardITProperties = ServiceRun.QuietProperties()
+            clsProperties.CommRemoting = True
+            clsProperties.EnterpriseServerIp = "127.0.0.1"
+            clsProperties.EnterpriseServerPort = CStr(run.StartEnterpriseServer())
+            run.WriteProperties(clsProperties)
+            run.WriteEvent("EntLog", "EntSource", 1, "before")
+            run.Start()
+            Assert.True(run.WaitForServiceEntry("Configuration loaded."))
+            run.WriteEvent("EntLog", "EntSource", 77, "to the enterprise server")
+
+            Assert.True(ServiceRun.WaitFor(Function() run.Query("SELECT Message FROM events").Length > 0))
+            Assert.Equal("EntLog|Information|EntSource|77|to the enterprise server", Assert.Single(run.Query("SELECT EventLogType, EntryType, Source, EventID, Message FROM events")))
+            Assert.Equal(Environment.MachineName & "|1.0.0.0", Assert.Single(run.Query("SELECT NetworkName, Version FROM clients")))
+            For Each clsAdapter As ClassNetworkInfo In ClassNetwork.GetNetworkInfo()
+                Assert.Contains(clsAdapter.MacAddress & "|" & clsAdapter.IpAddress, run.Query("SELECT MacAddress, IpAddress FROM clientnetwork"))
+            Next
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ClientRemotingServerAnswersOtherProcesses()
         Using run As New ServiceRun
             Dim clsProperties As ClassPcGuardITProperties = ServiceRun.QuietProperties()
