@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Windows.Forms
 
 ''' <summary>Finds the build's output folder and runs its programs as their users do.</summary>
 Public Module Product
@@ -33,5 +34,27 @@ Public Module Product
             Return strOut
         End Using
     End Function
+
+End Module
+
+''' <summary>Reads the parts' non-public members, as the designer-made fields of a form.</summary>
+Public Module Members
+
+    Public Function Member(ByVal obj As Object, ByVal strName As String) As Object
+        Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public
+        Dim t As Type = obj.GetType()
+        Do Until t Is Nothing
+            Dim prop As Reflection.PropertyInfo = t.GetProperty(strName, flags Or Reflection.BindingFlags.DeclaredOnly)
+            If prop IsNot Nothing Then Return prop.GetValue(obj, Nothing)
+            Dim fld As Reflection.FieldInfo = t.GetField(strName, flags Or Reflection.BindingFlags.DeclaredOnly)
+            If fld IsNot Nothing Then Return fld.GetValue(obj)
+            t = t.BaseType
+        Loop
+        Throw New MissingMemberException(obj.GetType().Name, strName)
+    End Function
+
+    Public Sub Invoke(ByVal obj As Object, ByVal strName As String, ByVal ParamArray args() As Object)
+        obj.GetType().GetMethod(strName, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(obj, args)
+    End Sub
 
 End Module

@@ -21,8 +21,8 @@ Public Class UserControlLicClient
         _clsModuleLicRequirement.ProduktId = "10"
         _clsModuleLicRequirement.VersionMajor = Version.Split(".")(0).ToString
         _clsModuleLicRequirement.VersionMinor = Version.Split(".")(1).ToString
-        _clsModuleLicRequirement.ProduktSubId = ProduktVersion.pcGuardIT.ProduktSubId.professional
-        _clsModuleLicRequirement.ModuleId = UserControlLibrary.UserControlTemplate.ModuleId.pcGuardITLicClient
+        _clsModuleLicRequirement.ProduktSubId = gallelin.LicInfo.ClassLicenseInfo.enumLicenseProductSubId.pgProfessional
+        _clsModuleLicRequirement.ModuleId = gallelin.LicInfo.ClassLicenseInfo.enumLicenseModuleId.ClientService
         _clsModuleLicRequirement.LicenseRequired = True
         'Add module to licensemap of produkt pcGuardIT
         _clsModuleLicRequirement.ProduktMap = AddToReqMap(_clsModuleLicRequirement.ProduktMap, 5)

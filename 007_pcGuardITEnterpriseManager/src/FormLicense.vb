@@ -198,8 +198,9 @@ Public Class FormLicense
             'save the license info
             _clsLicenseHandler.SaveLicense(Application.StartupPath, LicenseInformation)
 
-            ' The form is hidden, not closed, so its fields keep the outcome after the dialog.
-            Me.Hide()
+            ' The dialog ends hidden, not closed, so its fields keep the outcome after it. A
+            ' DialogResult ends it (Mono leaves the owner disabled after a plain Hide).
+            Me.DialogResult = DialogResult.OK
 
         End If
 
@@ -210,7 +211,7 @@ Public Class FormLicense
         ' Cancel leaves LicenseInformation untouched.
         SaveClicked = False
 
-        Me.Hide()
+        Me.DialogResult = DialogResult.Cancel
 
     End Sub
 
