@@ -8,39 +8,25 @@ Imports Xunit
 Public Class EnterpriseManagerTests
     Implements IDisposable
 
-    Private ReadOnly strPlugInList As String = Path.Combine(Application.StartupPath, "pcGuardITEnterpriseManager.xml")
-    Private intLicenseDialogs As Integer = 0
+    Private ReadOnly manager As New ManagerRun
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each strFile As String In {strPlugInList, "pcGuardITEnterpriseManager.Window.xml", "pcGuardIT.License.xml"}
-            File.Delete(Path.Combine(Application.StartupPath, strFile))
-        Next
+        manager.Dispose()
     End Sub
 
     Private Sub WritePlugInList(ByVal ParamArray astrPlugIns()() As String)
-        Dim strXml As String = "<PlugIns>"
-        For Each astrPlugIn() As String In astrPlugIns
-            strXml &= "<PlugIn><Location>" & astrPlugIn(0) & "</Location><Name>" & astrPlugIn(1) & "</Name><Type>" & astrPlugIn(2) & "</Type></PlugIn>"
-        Next
-        File.WriteAllText(strPlugInList, strXml & "</PlugIns>")
+        manager.WritePlugInList(astrPlugIns)
     End Sub
 
-    ''' <summary>Starts the manager as a user without a key does: every licence dialog is cancelled.</summary>
     Private Function ShowManager() As FormMain
-        Dim timer As New Timer
-        timer.Interval = 100
-        AddHandler timer.Tick, Sub()
-                                   For Each frmLicense As FormLicense In Application.OpenForms.OfType(Of FormLicense)().ToList()
-                                       intLicenseDialogs += 1
-                                       frmLicense.DialogResult = DialogResult.Cancel
-                                   Next
-                               End Sub
-        timer.Start()
-        Dim frm As New FormMain
-        frm.Show()
-        timer.Stop()
-        Return frm
+        Return manager.Show()
     End Function
+
+    Private ReadOnly Property intLicenseDialogs As Integer
+        Get
+            Return manager.LicenseDialogs
+        End Get
+    End Property
 
     Private Shared Function Buttons(ByVal frm As FormMain) As List(Of String)
         Return CType(Member(frm, "BlendPanelBg"), Control).Controls.OfType(Of ImageButton)().Select(Function(b) b.Text).ToList()
