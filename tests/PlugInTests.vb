@@ -89,4 +89,96 @@ Public Class PlugInTests
         Assert.Equal(2, manager.LicenseDialogs)
     End Sub
 
+    <Fact>
+    Public Sub EventLogViewerGroupsEventsIntoKindsAndSavesTheFilter()
+        Dim strLogFolder As String = NewTempFolder()
+        For Each astrEvent() As String In {({"I", "1", "first"}), ({"I", "1", "again"}), ({"I", "2", "other kind"}), ({"W", "1", "a warning"})}
+            Run("pgEvent.exe", strLogFolder, "/L=ViewLog", "/S=ViewSource", "/T=" & astrEvent(0), "/I=" & astrEvent(1), """/M=" & astrEvent(2) & """")
+        Next
+        Environment.SetEnvironmentVariable("MONO_EVENTLOG_TYPE", "local:" & strLogFolder)
+        manager.WritePlugInList({ManagerRun.BinFile("gallelinpcGuardITEventLogViewer.dll"), "gallelin.pcGuardITEventLogViewer.UserControlEventLogViewer", "gallelin.usercontrol"})
+        Dim viewer As gallelin.pcGuardITEventLogViewer.UserControlEventLogViewer = ManagerRun.PlugIn(Of gallelin.pcGuardITEventLogViewer.UserControlEventLogViewer)(manager.Show())
+        Dim list As GlacialList = CType(Member(viewer, "GlacialListEventLog"), GlacialList)
+
+        ' One row a kind: type, source, category and id.
+        Assert.Equal({"Information 1", "Information 2", "Warning 1"}, list.Items.Cast(Of GLItem)().Select(Function(i) i.SubItems(1).Text & " " & i.SubItems(4).Text).OrderBy(Function(k) k).ToArray())
+        Assert.All(list.Items.Cast(Of GLItem)(), Sub(i) Assert.True(i.SubItems(0).Checked And Not i.SubItems(6).Checked))
+        Assert.Equal("---", list.Items(0).SubItems(3).Text)
+
+        ' Holding the right button on a row shows that event.
+        Dim intWarning As Integer = list.Items.Cast(Of GLItem)().ToList().FindIndex(Function(i) i.SubItems(1).Text = "Warning")
+        Dim e As New MouseEventArgs(MouseButtons.Right, 1, 60, list.ItemHeight * (intWarning + 1) + 2, 0)
+        Invoke(list, "OnMouseDown", e)
+        Dim frmDetails As Form = CType(Member(viewer, "frmEventLogDetails"), Form)
+        Assert.True(frmDetails.Visible)
+        Assert.Equal("a warning", CType(Member(frmDetails, "LabelMessageValue"), Label).Text)
+        Assert.Equal("ViewSource", CType(Member(frmDetails, "LabelSourceValue"), Label).Text)
+        Invoke(list, "OnMouseUp", e)
+        Assert.False(frmDetails.Visible)
+
+        ' Untick the second kind, mark the warning urgent, and untick and mark the first: an
+        ' inactive kind cannot stay urgent.
+        Dim intSecond As Integer = list.Items.Cast(Of GLItem)().ToList().FindIndex(Function(i) i.SubItems(4).Text = "2")
+        Dim intFirst As Integer = list.Items.Cast(Of GLItem)().ToList().FindIndex(Function(i) i.SubItems(1).Text = "Information" And i.SubItems(4).Text = "1")
+        ClickCell(list, intSecond, 0)
+        ClickCell(list, intWarning, 6)
+        ClickCell(list, intFirst, 0)
+        ClickCell(list, intFirst, 6)
+        Invoke(viewer, "LabelEventSave_Click", Nothing, EventArgs.Empty)
+        Assert.True(File.Exists(ManagerRun.StartupFile("Temp/pcGuardIT.ConfigurationChanged.tmp")))
+
+        Dim ds As New DataSet
+        ds.ReadXmlSchema(ManagerRun.StartupFile("pcGuardIT.EventLogConfiguration.xsd"))
+        ds.ReadXml(ManagerRun.StartupFile("pcGuardIT.EventLogConfiguration.ViewLog.xml"))
+        Assert.Equal({"Information 1 False False", "Information 2 False False", "Warning 1 True True"},
+                     ds.Tables(0).Rows.Cast(Of DataRow)().Select(Function(r) r("EntryType") & " " & r("EventID") & " " & r("Checked") & " " & r("Urgent")).OrderBy(Function(k) k).ToArray())
+
+        ' Refresh reads the saved filter back.
+        Invoke(viewer, "LabelEventRefresh_Click", Nothing, EventArgs.Empty)
+        Assert.Equal({"Information 1 False False", "Information 2 False False", "Warning 1 True True"},
+                     list.Items.Cast(Of GLItem)().Select(Function(i) i.SubItems(1).Text & " " & i.SubItems(4).Text & " " & i.SubItems(0).Checked & " " & i.SubItems(6).Checked).OrderBy(Function(k) k).ToArray())
+        File.Delete(ManagerRun.StartupFile("pcGuardIT.EventLogConfiguration.ViewLog.xml"))
+    End Sub
+
+    <Fact>
+    Public Sub FileCheckerEditsDeletesAndSavesItsFiles()
+        Dim strPresent As String = GetType(PlugInTests).Assembly.Location
+        File.WriteAllText(ManagerRun.StartupFile("pcGuardIT.FileConfiguration.xml"),
+            "<FileConfiguration><File><FilePathAndName>" & strPresent & "</FilePathAndName><Checked>true</Checked><Activity>FileActivityType.Today</Activity></File>" &
+            "<File><FilePathAndName>/no/such/file.log</FilePathAndName><Checked>true</Checked><Activity>FileActivityType.Existant</Activity></File></FileConfiguration>")
+        manager.WritePlugInList({ManagerRun.BinFile("gallelinpcGuardITFileChecker.dll"), "gallelin.pcGuardITFileChecker.UserControlFileChecker", "gallelin.usercontrol"})
+        Dim checker As gallelin.pcGuardITFileChecker.UserControlFileChecker = ManagerRun.PlugIn(Of gallelin.pcGuardITFileChecker.UserControlFileChecker)(manager.Show())
+        Dim list As GlacialList = CType(Member(checker, "GlacialListFiles"), GlacialList)
+
+        Assert.Equal({strPresent, "/no/such/file.log"}, Column(list, 1))
+        Assert.Equal({"Changed today", "File exists"}, Column(list, 5))
+        Assert.Equal(Drawing.Color.DarkRed, list.Items(1).ForeColor)
+        Assert.Equal("---", list.Items(1).SubItems(2).Text)
+        Assert.NotEqual("---", list.Items(0).SubItems(2).Text)
+
+        ' The activity is chosen in the cell's drop-down.
+        ClickCell(list, 1, 5)
+        Dim cmbActivity As ComboBox = list.Controls.OfType(Of ComboBox)().Single()
+        Assert.Equal({"File exists", "Changed today"}, cmbActivity.Items.Cast(Of String)().ToArray())
+        cmbActivity.SelectedIndex = 1
+        Invoke(cmbActivity, "OnSelectionChangeCommitted", EventArgs.Empty)
+        Assert.Empty(list.Controls.OfType(Of ComboBox)())
+        Assert.Equal("Changed today", list.Items(1).SubItems(5).Text)
+
+        ' Delete removes the selected row; Save writes the rest.
+        ClickCell(list, 0, 1)
+        Invoke(checker, "LabelDeleteEntry_Click", Nothing, EventArgs.Empty)
+        Assert.Equal({"/no/such/file.log"}, Column(list, 1))
+        Invoke(checker, "LabelFilesSave_Click", Nothing, EventArgs.Empty)
+        Assert.True(File.Exists(ManagerRun.StartupFile("Temp/pcGuardIT.ConfigurationChanged.tmp")))
+
+        Dim colSaved As New Collection
+        ClassCommon.LoadFileEntries(colSaved)
+        Dim saved As ClassFilesEntry = CType(Assert.Single(colSaved.Cast(Of Object)()), ClassFilesEntry)
+        Assert.Equal("/no/such/file.log", saved.FilePathAndName)
+        Assert.Equal("FileActivityType.Today", saved.Activity)
+        Invoke(checker, "LabelFilesRefresh_Click", Nothing, EventArgs.Empty)
+        Assert.Equal({"Changed today"}, Column(list, 5))
+    End Sub
+
 End Class
