@@ -181,4 +181,73 @@ Public Class PlugInTests
         Assert.Equal({"Changed today"}, Column(list, 5))
     End Sub
 
+    <Fact>
+    Public Sub ClientOptionsShowChecksAndSaveTheSettingsAndTheTheme()
+        Dim strThemes As String = ManagerRun.StartupFile("pcGuardIT.GuiThemes.xml")
+        Dim strThemesBefore As String = File.ReadAllText(strThemes)
+        Dim strSettings As String = ManagerRun.StartupFile("pcGuardIT.Properties.xml")
+        Try
+            Dim clsStored As New ClassPcGuardITProperties
+            clsStored.MailTo = "admin@localhost"
+            clsStored.LogTimeToSend = Today.AddHours(18.5).ToString()
+            clsStored.EnterpriseServerPort = "15121"
+            clsStored.ClientServerPort = "15120"
+            Call New ClassPcGuardITProperties().SaveProperties(clsStored)
+            manager.WritePlugInList({ManagerRun.BinFile("gallelinpcGuardITClientOptions.dll"), "gallelin.pcGuardITClientOptions.UserControlClientOptions", "gallelin.usercontrol"})
+            Dim options As gallelin.pcGuardITClientOptions.UserControlClientOptions = ManagerRun.PlugIn(Of gallelin.pcGuardITClientOptions.UserControlClientOptions)(manager.Show())
+            Dim field As Func(Of String, Control) = Function(strName) CType(Member(options, strName), Control)
+
+            ' The stored settings, and the fields their switches enable.
+            Assert.Equal("admin@localhost", field("TextBoxOptEmailTo").Text)
+            Assert.Equal("HTML", field("ComboBoxMailFormat").Text)
+            Assert.Equal({"PNG", "GIF"}, CType(field("ComboBoxMailPictureFormat"), ComboBox).Items.Cast(Of String)().ToArray())
+            Assert.True(field("TextBoxSmtpServer").Enabled)
+            Assert.False(field("TextBoxPgServerIpPort").Enabled)
+            Assert.False(field("TextBoxSyslogServerIpAddress").Enabled)
+            Assert.Equal("*"c, CType(field("TextBoxOptPass"), TextBox).PasswordChar)
+            CType(field("CheckBoxCommSyslog"), CheckBox).Checked = True
+            Assert.True(field("TextBoxSyslogServerIpAddress").Enabled)
+
+            ' Two equal ports: nothing is written.
+            field("TextBoxOptEmailTo").Text = "changed@localhost"
+            field("TextBoxSyslogServerIpAddress").Text = "127.0.0.1"
+            field("TextBoxSyslogServerIpPort").Text = "5514"
+            field("TextBoxPgClientIpPort").Text = "15121"
+            Dim strBefore As String = File.ReadAllText(strSettings)
+            Invoke(options, "LabelOptionsSave_Click", Nothing, EventArgs.Empty)
+            Assert.Equal(strBefore, File.ReadAllText(strSettings))
+            Assert.False(File.Exists(ManagerRun.StartupFile("Temp/pcGuardIT.ConfigurationChanged.tmp")))
+
+            ' Corrected: the settings, the days, the hidden password and the chosen theme are saved.
+            field("TextBoxPgClientIpPort").Text = "15122"
+            field("TextBoxOptPass").Text = "key secret"
+            CType(field("CheckBoxSendEveryDay"), CheckBox).Checked = False
+            For Each strDay As String In {"CheckBoxMonday", "CheckBoxTuesday", "CheckBoxWednesday", "CheckBoxThursday", "CheckBoxFriday", "CheckBoxSaturday", "CheckBoxSunday"}
+                CType(field(strDay), CheckBox).Checked = (strDay = "CheckBoxMonday" Or strDay = "CheckBoxWednesday")
+            Next
+            CType(Member(field("UserControlThemesSelectorInOptions"), "ComboBoxThemes"), ComboBox).SelectedItem = "Classic"
+            Invoke(options, "LabelOptionsSave_Click", Nothing, EventArgs.Empty)
+            Assert.True(File.Exists(ManagerRun.StartupFile("Temp/pcGuardIT.ConfigurationChanged.tmp")))
+            Assert.DoesNotContain("secret", File.ReadAllText(strSettings))
+
+            Dim clsSaved As New ClassPcGuardITProperties
+            Assert.True(clsSaved.LoadProperties())
+            Assert.Equal("changed@localhost", clsSaved.MailTo)
+            Assert.Equal("key secret", clsSaved.KeyPasswd)
+            Assert.True(clsSaved.CommSyslog)
+            Assert.Equal("5514", clsSaved.SyslogServerPort)
+            Assert.Equal("15122", clsSaved.ClientServerPort)
+            Assert.Equal("1010000", clsSaved.LogSendDays)
+            Assert.Equal("18:30", CDate(clsSaved.LogTimeToSend).ToString("HH:mm"))
+
+            ' The manager starts with the chosen theme next time.
+            Dim frmNext As pcGuardITEnterpriseManager.FormMain = manager.Show()
+            Assert.Equal("Classic", CType(Member(frmNext, "clsCurrentGuiTheme"), gallelin.UserControlLibrary.ClassUserControlStyle).ThemeName)
+        Finally
+            File.WriteAllText(strThemes, strThemesBefore)
+            File.Delete(strSettings)
+            File.Delete(ManagerRun.StartupFile("Temp/pcGuardIT.EntConfigurationChanged.tmp"))
+        End Try
+    End Sub
+
 End Class
