@@ -5,8 +5,13 @@ Imports Xunit
 
 ''' <summary>pgEvent run as its users run it, against a local-file event log.</summary>
 Public Class PgEventTests
+    Implements IDisposable
 
     Private ReadOnly strLogFolder As String = NewTempFolder()
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Directory.Delete(strLogFolder, True)
+    End Sub
 
     Private Function ReadLog(ByVal strLog As String) As EventLogEntry()
         Environment.SetEnvironmentVariable("MONO_EVENTLOG_TYPE", "local:" & strLogFolder)

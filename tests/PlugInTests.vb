@@ -138,6 +138,7 @@ Public Class PlugInTests
         Assert.Equal({"Information 1 False False", "Information 2 False False", "Warning 1 True True"},
                      list.Items.Cast(Of GLItem)().Select(Function(i) i.SubItems(1).Text & " " & i.SubItems(4).Text & " " & i.SubItems(0).Checked & " " & i.SubItems(6).Checked).OrderBy(Function(k) k).ToArray())
         File.Delete(ManagerRun.StartupFile("pcGuardIT.EventLogConfiguration.ViewLog.xml"))
+        Directory.Delete(strLogFolder, True)
     End Sub
 
     <Fact>

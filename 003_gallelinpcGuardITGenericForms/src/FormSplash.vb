@@ -99,7 +99,9 @@ Public Class FormSplash
         End Get
         Set(ByVal Value As String)
             LabelStatus.Text = Value
-            ' Refresh paints the new text at once, even while the UI thread is busy.
+            ' Refresh paints the new text at once, even while the UI thread is busy. Mono paints a
+            ' window only once its pending window events have been handled.
+            System.Windows.Forms.Application.DoEvents()
             Me.Refresh()
         End Set
     End Property
