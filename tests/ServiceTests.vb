@@ -130,6 +130,26 @@ Public Class ServiceTests
     End Sub
 
     <Fact>
+    Public Sub FailedMailIsReportedAndKeepsTheEventsForTheNextReport()
+        Using run As New ServiceRun
+            Dim clsProperties As ClassPcGuardITProperties = ServiceRun.QuietProperties()
+            clsProperties.CommSendEmail = True
+            run.WriteProperties(clsProperties)
+            run.WriteEvent("WatchLog", "FilterSource", 9, "written before the start")
+            run.Start()
+            Assert.True(run.WaitForServiceEntry("Configuration loaded."))
+            run.WriteEvent("WatchLog", "FilterSource", 3, "kept after a failed mail")
+            Thread.Sleep(1500)
+            ' No SMTP server listens: the urgent report fails.
+            File.WriteAllText(run.AppFile("Temp\pcGuardIT.UrgentFlag.tmp"), vbCr)
+            Assert.True(run.WaitForServiceEntry("Sending mail failed.", 60))
+            Assert.True(run.ServiceEntries().Any(Function(e) e.Contains("Error while sending mail.")))
+            run.Stop()
+            Assert.Contains("kept after a failed mail", Collected(run, "WatchLog"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DailyMailAtLogTimeToSendWithTheWholeReport()
         Using run As New ServiceRun, smtp As New SmtpSink
             If Now.Second > 45 Then Thread.Sleep((62 - Now.Second) * 1000)
