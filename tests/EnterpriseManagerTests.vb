@@ -14,20 +14,6 @@ Public Class EnterpriseManagerTests
         manager.Dispose()
     End Sub
 
-    Private Sub WritePlugInList(ByVal ParamArray astrPlugIns()() As String)
-        manager.WritePlugInList(astrPlugIns)
-    End Sub
-
-    Private Function ShowManager() As FormMain
-        Return manager.Show()
-    End Function
-
-    Private ReadOnly Property intLicenseDialogs As Integer
-        Get
-            Return manager.LicenseDialogs
-        End Get
-    End Property
-
     Private Shared Function Buttons(ByVal frm As FormMain) As List(Of String)
         Return CType(Member(frm, "BlendPanelBg"), Control).Controls.OfType(Of ImageButton)().Select(Function(b) b.Text).ToList()
     End Function
@@ -35,16 +21,16 @@ Public Class EnterpriseManagerTests
     <Fact>
     Public Sub PlugInsAreLoadedByTheirTypeAndLicence()
         Dim strTests As String = GetType(FreePlugIn).Assembly.Location
-        WritePlugInList({strTests, "pcGuardIT.Tests.FreePlugIn", "gallelin.usercontrol"},
+        manager.WritePlugInList({strTests, "pcGuardIT.Tests.FreePlugIn", "gallelin.usercontrol"},
                         {strTests, "pcGuardIT.Tests.PlainControl", "plain.control"},
                         {strTests, "pcGuardIT.Tests.LicensedPlugIn", "gallelin.usercontrol"},
                         {strTests, "pcGuardIT.Tests.FreeLicensePlugIn", "gallelin.usercontrol.license"},
                         {Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "gallelinpcGuardITLicClient.dll"), "gallelin.pcGuardITLicClient.UserControlLicClient", "gallelin.usercontrol.license"},
                         {strTests, "pcGuardIT.Tests.InfoPlugIn", "gallelin.usercontrol.info"})
-        Dim frm As FormMain = ShowManager()
+        Dim frm As FormMain = manager.Show()
         Try
             ' The two modules that need a licence asked for it and got no panel entry.
-            Assert.Equal(2, intLicenseDialogs)
+            Assert.Equal(2, manager.LicenseDialogs)
             Dim lstPanel As List(Of String) = CType(Member(frm, "PanelContainer"), Control).Controls.Cast(Of Control)().Select(Function(c) c.GetType().Name).ToList()
             Assert.Equal({"FreePlugIn", "PlainControl", "FreeLicensePlugIn", "InfoPlugIn"}, lstPanel)
 
@@ -76,13 +62,13 @@ Public Class EnterpriseManagerTests
     <Fact>
     Public Sub WindowComesBackWhereItWasLeft()
         Dim strTests As String = GetType(FreePlugIn).Assembly.Location
-        WritePlugInList({strTests, "pcGuardIT.Tests.FreePlugIn", "gallelin.usercontrol"})
-        Dim frm As FormMain = ShowManager()
+        manager.WritePlugInList({strTests, "pcGuardIT.Tests.FreePlugIn", "gallelin.usercontrol"})
+        Dim frm As FormMain = manager.Show()
         frm.Bounds = New Drawing.Rectangle(40, 30, 700, 500)
         Invoke(frm, "OnDeactivate", EventArgs.Empty)
         frm.Close()
 
-        frm = ShowManager()
+        frm = manager.Show()
         Try
             Assert.Equal(New Drawing.Rectangle(40, 30, 700, 500), frm.Bounds)
         Finally

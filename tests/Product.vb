@@ -20,6 +20,18 @@ Public Module Product
         Return strDir
     End Function
 
+    ''' <summary>Runs a shell command line; returns its output, trimmed.</summary>
+    Public Function Shell(ByVal strCommand As String) As String
+        Dim psi As New ProcessStartInfo("/bin/sh", "-c """ & strCommand & """")
+        psi.UseShellExecute = False
+        psi.RedirectStandardOutput = True
+        Using p As Process = Process.Start(psi)
+            Dim strOut As String = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return strOut.Trim()
+        End Using
+    End Function
+
     ''' <summary>Runs a program of the output folder under Mono with the given event log folder; returns its output.</summary>
     Public Function Run(ByVal strExe As String, ByVal strEventLogFolder As String, ByVal ParamArray strArgs() As String) As String
         Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(Folder, strExe) & """ " & String.Join(" ", strArgs))

@@ -28,12 +28,6 @@ Public Class ServiceRun
         Shell("ln -s /usr/lib/mono/4.5/mono-service.exe '" & Path.Combine(AppFolder, "mono-service.exe") & "'")
     End Sub
 
-    Public Shared Sub Shell(ByVal strCommand As String)
-        Using p As Process = Process.Start(New ProcessStartInfo("/bin/sh", "-c """ & strCommand & """") With {.UseShellExecute = False})
-            p.WaitForExit()
-        End Using
-    End Sub
-
     Public Function AppFile(ByVal strName As String) As String
         Return Path.Combine(AppFolder, strName.Replace("\"c, "/"c))
     End Function

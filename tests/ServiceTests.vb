@@ -149,13 +149,20 @@ Public Class ServiceTests
         End Using
     End Sub
 
+    ''' <summary>Settings that mail the report at the current minute; near a minute's end it waits
+    ''' for the next one, so that the service starts within the minute.</summary>
+    Private Shared Function MailThisMinute() As ClassPcGuardITProperties
+        If Now.Second > 45 Then Thread.Sleep((62 - Now.Second) * 1000)
+        Dim clsProperties As ClassPcGuardITProperties = ServiceRun.QuietProperties()
+        clsProperties.CommSendEmail = True
+        clsProperties.LogTimeToSend = Now.ToString("HH:mm")
+        Return clsProperties
+    End Function
+
     <Fact>
     Public Sub DailyMailAtLogTimeToSendWithTheWholeReport()
         Using run As New ServiceRun, smtp As New SmtpSink
-            If Now.Second > 45 Then Thread.Sleep((62 - Now.Second) * 1000)
-            Dim clsProperties As ClassPcGuardITProperties = ServiceRun.QuietProperties()
-            clsProperties.CommSendEmail = True
-            clsProperties.LogTimeToSend = Now.ToString("HH:mm")
+            Dim clsProperties As ClassPcGuardITProperties = MailThisMinute()
             run.WriteProperties(clsProperties)
             File.WriteAllText(run.AppFile("pcGuardIT.DriveConfiguration.xml"), "<DriveConfiguration><Drive><DriveID>/</DriveID><Checked>true</Checked></Drive></DriveConfiguration>")
             File.WriteAllText(run.AppFile("pcGuardIT.FileConfiguration.xml"), "<FileConfiguration><File><FilePathAndName>" & run.AppFile("PcGuardITService.exe") & "</FilePathAndName><Checked>true</Checked><Activity>FileActivityType.Existant</Activity></File></FileConfiguration>")
@@ -178,10 +185,7 @@ Public Class ServiceTests
     <Fact>
     Public Sub NoMailOnADayThatIsNotChosen()
         Using run As New ServiceRun, smtp As New SmtpSink
-            If Now.Second > 45 Then Thread.Sleep((62 - Now.Second) * 1000)
-            Dim clsProperties As ClassPcGuardITProperties = ServiceRun.QuietProperties()
-            clsProperties.CommSendEmail = True
-            clsProperties.LogTimeToSend = Now.ToString("HH:mm")
+            Dim clsProperties As ClassPcGuardITProperties = MailThisMinute()
             clsProperties.LogSendEveryDay = False
             clsProperties.LogSendDays = "0000000"
             run.WriteProperties(clsProperties)

@@ -5,17 +5,6 @@ Imports Xunit
 ''' <summary>ClassWMI and ClassNetwork, through the WMI stand-in, against what this machine reports.</summary>
 Public Class WmiTests
 
-    Private Shared Function Shell(ByVal strCommand As String) As String
-        Dim psi As New ProcessStartInfo("/bin/sh", "-c """ & strCommand & """")
-        psi.UseShellExecute = False
-        psi.RedirectStandardOutput = True
-        Using p As Process = Process.Start(psi)
-            Dim strOut As String = p.StandardOutput.ReadToEnd()
-            p.WaitForExit()
-            Return strOut.Trim()
-        End Using
-    End Function
-
     <Fact>
     Public Sub ComputerAndDrivesAreThisMachines()
         Dim wmi As New ClassWMI(True, True, True, False)

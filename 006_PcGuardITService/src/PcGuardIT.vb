@@ -448,10 +448,10 @@ Public Class PcGuardIT
 
             Catch ex As Exception
 
-                ' The handler is keyed by the log name. ShutDownService and GenerateMail look
-                ' it up by LogFileName, so the two must stay equal.
                 ' The filter is keyed with the settings' user-name option, so they come first.
                 objClassEventLogEventHandler.pcGuardITProperties = _clsProperties
+                ' The handler is keyed by the log name. ShutDownService and GenerateMail look
+                ' it up by LogFileName, so the two must stay equal.
                 objClassEventLogEventHandler.CreatEventLogHandler(l.Log.ToString)
                 Try
                     collClassEventLogEventHandler.Add(objClassEventLogEventHandler, l.Log.ToString)
