@@ -24,7 +24,10 @@ Public Class PgEventTests
 
     <Fact>
     Public Sub EntryIsWrittenListedAndFound()
-        Run("pgEvent.exe", strLogFolder, "/L=PgTestLog", "/T=W", "/S=PgTestSource", "/C=3", "/I=987", """/M=hello event log""")
+        Dim strOut As String = Run("pgEvent.exe", strLogFolder, "/L=PgTestLog", "/T=W", "/S=PgTestSource", "/C=3", "/I=987", """/M=hello event log""", "/VERBOSE")
+        ' The switches are not case-sensitive, /VERBOSE as the help spells it included.
+        Assert.Contains("Setting EventID to 987", strOut)
+        Assert.Contains("New entry successfully written into EventLog PgTestLog", strOut)
 
         Dim entry As EventLogEntry = Assert.Single(ReadLog("PgTestLog"))
         Assert.Equal(EventLogEntryType.Warning, entry.EntryType)

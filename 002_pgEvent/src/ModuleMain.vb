@@ -57,7 +57,7 @@ Module ModuleMain
             ' Scanned before the loop so that verbose messages also appear for switches given
             ' ahead of /verbose. It matches anywhere in the joined command line, so a value
             ' containing "/verbose" also turns it on.
-            If (InStr((Join(strArguments, " ")), "/verbose")) > 0 Then
+            If (InStr(1, (Join(strArguments, " ")), "/verbose", CompareMethod.Text)) > 0 Then
                 bVerboseFlag = True
                 DisplayVerboseInformation("Verbose mode is enabled...")
                 DisplayVerboseInformation("Parsing entered parameters...")
