@@ -65,6 +65,28 @@ Public Class ServiceTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ReloadMovesTheClientRemotingServerToTheNewPort()
+        Using run As New ServiceRun
+            Dim clsProperties As ClassPcGuardITProperties = ServiceRun.QuietProperties()
+            run.WriteProperties(clsProperties)
+            run.Start()
+            Assert.True(run.WaitForServiceEntry("Configuration loaded."))
+            Dim iOldPort As Integer = CInt(clsProperties.ClientServerPort)
+            clsProperties.ClientServerPort = CStr(ServiceRun.FreePort())
+            run.WriteProperties(clsProperties)
+            File.WriteAllText(run.AppFile("Temp\pcGuardIT.ConfigurationChanged.tmp"), vbCr)
+            Assert.True(run.WaitForServiceEntry("Configuration reloaded."))
+
+            Assert.Equal("1.0.0.0", ClassRemotingClient.GetClientVersion("127.0.0.1", clsProperties.ClientServerPort))
+            Assert.Throws(Of SocketException)(Sub() Call New TcpClient("127.0.0.1", iOldPort).Close())
+            Assert.DoesNotContain(run.ServiceEntries(), Function(e) e.Contains("Could not initialize") OrElse e.Contains("Error initializing"))
+            ' The reloaded service goes on: the next urgent flag is taken.
+            File.WriteAllText(run.AppFile("Temp\pcGuardIT.UrgentFlag.tmp"), vbCr)
+            Assert.True(run.WaitForServiceEntry("Urgent flag detected"))
+        End Using
+    End Sub
+
     ''' <summary>Writes events 1 to 4 of FilterSource into a watched log, then stops the service.</summary>
     Private Shared Function CollectWithFilter(ByVal bUserNameInFilter As Boolean) As String
         Using run As New ServiceRun
@@ -273,6 +295,8 @@ Public Class ServiceTests
             Assert.Equal("2", astrCounts(iSlot))
             Assert.Equal("0", astrCounts(iSlot + 1))
             Assert.Equal("1", astrCounts(If(iSlot > 10, 0, 720)))
+            ' The memory counter reads this machine's memory in use.
+            Assert.True(CInt(File.ReadAllLines(run.AppFile("Temp\pcGuardIT.PerfData.Mem.dat"))(0).Split(","c)(iSlot)) > 0)
         End Using
     End Sub
 

@@ -24,7 +24,10 @@ Public Class ClassClientRemotingServer
         Catch ex As Exception
         End Try
 
-        RemotingConfiguration.RegisterWellKnownServiceType(GetType(gallelin.pcGuardITCommon.ClassClientRemotingLibrary), "pcGuardITClient", WellKnownObjectMode.Singleton)
+        ' The well-known type is registered once: after a reload that moves the port, the channel on the new port serves it.
+        If RemotingConfiguration.GetRegisteredWellKnownServiceTypes().Length = 0 Then
+            RemotingConfiguration.RegisterWellKnownServiceType(GetType(gallelin.pcGuardITCommon.ClassClientRemotingLibrary), "pcGuardITClient", WellKnownObjectMode.Singleton)
+        End If
 
 
     End Function
