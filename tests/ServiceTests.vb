@@ -56,13 +56,41 @@ Public Class ServiceTests
     <Fact>
     Public Sub ReloadsWhenTheMarkerAppears()
         Using run As New ServiceRun
-            run.WriteProperties(ServiceRun.QuietProperties())
+            ' Without a send time every tick fails on it, and the service still goes on.
+            Dim clsProperties As ClassPcGuardITProperties = ServiceRun.QuietProperties()
+            clsProperties.LogTimeToSend = ""
+            run.WriteProperties(clsProperties)
             run.Start()
             Assert.True(run.WaitForServiceEntry("Configuration loaded."))
             File.WriteAllText(run.AppFile("Temp\pcGuardIT.ConfigurationChanged.tmp"), vbCr)
             Assert.True(run.WaitForServiceEntry("Configuration reloaded."))
             Assert.False(File.Exists(run.AppFile("Temp\pcGuardIT.ConfigurationChanged.tmp")))
+
+            ' A reload of unreadable settings fails; they load again once they are whole.
+            File.WriteAllText(run.AppFile("pcGuardIT.Properties.xml"), "<ClassPcGuardITProperties>")
+            File.WriteAllText(run.AppFile("Temp\pcGuardIT.ConfigurationChanged.tmp"), vbCr)
+            Assert.True(run.WaitForServiceEntry("Configuration could not be loaded"))
+            run.WriteProperties(ServiceRun.QuietProperties())
+            Assert.True(ServiceRun.WaitFor(Function() run.ServiceEntries().Where(Function(e) e.Contains("Configuration reloaded.")).Count() = 2))
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub ClientPortInUseIsReportedOnceAndTheServiceGoesOn()
+        Dim listener As New TcpListener(IPAddress.Any, 0)
+        listener.Start()
+        Using run As New ServiceRun
+            Dim clsProperties As ClassPcGuardITProperties = ServiceRun.QuietProperties()
+            clsProperties.ClientServerPort = CStr(CType(listener.LocalEndpoint, IPEndPoint).Port)
+            run.WriteProperties(clsProperties)
+            run.Start()
+            Assert.True(run.WaitForServiceEntry("Configuration loaded."))
+            Thread.Sleep(3000)
+            Assert.Single(run.ServiceEntries().Where(Function(e) e.Contains("Could not initialize Remoting Server on Port: " & clsProperties.ClientServerPort)))
+            File.WriteAllText(run.AppFile("Temp\pcGuardIT.UrgentFlag.tmp"), vbCr)
+            Assert.True(run.WaitForServiceEntry("Urgent flag detected"))
+        End Using
+        listener.Stop()
     End Sub
 
     <Fact>
@@ -95,7 +123,8 @@ Public Class ServiceTests
             clsProperties.UserNameForEventLogFilter = bUserNameInFilter
             run.WriteProperties(clsProperties)
             run.WriteEvent("WatchLog", "FilterSource", 9, "written before the start")
-            WriteFilter(run, "WatchLog", {1, False, False, ""}, {2, False, False, "someone"}, {3, True, False, ""})
+            ' A row without a user name is skipped; the rows after it still count.
+            WriteFilter(run, "WatchLog", {7, False, False, DBNull.Value}, {1, False, False, ""}, {2, False, False, "someone"}, {3, True, False, ""})
             run.Start()
             Assert.True(run.WaitForServiceEntry("Configuration loaded."))
             For i As Integer = 1 To 4
@@ -141,11 +170,12 @@ Public Class ServiceTests
 
             run.Start()
             Assert.True(ServiceRun.WaitFor(Function() run.ServiceEntries().Where(Function(e) e.Contains("service started.")).Count() = 2))
-            run.WriteEvent("WatchLog", "FilterSource", 5, "an urgent one")
+            run.WriteEvent("WatchLog", "FilterSource", 5, "an urgent one <over 90%>")
             Dim strMail As String = smtp.WaitForMail()
             Assert.Contains("Subject: pcGuardIT URGENT log from " & Environment.MachineName, strMail)
             Assert.Contains("collected in the first run", strMail)
-            Assert.Contains("an urgent one", strMail)
+            ' A message's own markup shows as text.
+            Assert.Contains("an urgent one &lt;over 90%&gt;", strMail)
             Assert.True(run.WaitForServiceEntry("Urgent flag detected"))
             Assert.True(run.WaitForServiceEntry("Mail sent."))
         End Using
@@ -282,13 +312,20 @@ Public Class ServiceTests
 
     <Fact>
     Public Sub PerformanceSamplesAddToTheSavedDaySlots()
+        ' The first sample, half a minute after the start, falls into the slot of the start.
+        Do Until CInt(Now.TimeOfDay.TotalMinutes) \ 2 = CInt(Now.AddSeconds(50).TimeOfDay.TotalMinutes) \ 2
+            Thread.Sleep(1000)
+        Loop
         Using run As New ServiceRun
             Dim strLine As String = String.Concat(Enumerable.Repeat("1,", 721))
             File.WriteAllText(run.AppFile("Temp\pcGuardIT.PerfData.Cpu.dat"), strLine & vbLf & strLine & vbLf)
+            ' Memory data saved two days ago: none of its slots is today's.
+            File.WriteAllText(run.AppFile("Temp\pcGuardIT.PerfData.Mem.dat"), strLine & vbLf & strLine & vbLf)
+            File.SetLastWriteTime(run.AppFile("Temp\pcGuardIT.PerfData.Mem.dat"), Now.AddDays(-2))
             run.WriteProperties(ServiceRun.QuietProperties())
             run.Start()
             Assert.True(run.WaitForServiceEntry("pcGuardIT service started."))
-            Assert.True(ServiceRun.WaitFor(Function() File.Exists(run.AppFile("Temp\pcGuardIT.PerfData.Mem.dat")), 45))
+            Assert.True(ServiceRun.WaitFor(Function() File.GetLastWriteTime(run.AppFile("Temp\pcGuardIT.PerfData.Mem.dat")) > Now.AddMinutes(-1), 45))
             Dim iSlot As Integer = CInt(Now.TimeOfDay.TotalMinutes) \ 2
 
             Dim astrCounts() As String = File.ReadAllLines(run.AppFile("Temp\pcGuardIT.PerfData.Cpu.dat"))(1).Split(","c)
@@ -296,7 +333,10 @@ Public Class ServiceTests
             Assert.Equal("0", astrCounts(iSlot + 1))
             Assert.Equal("1", astrCounts(If(iSlot > 10, 0, 720)))
             ' The memory counter reads this machine's memory in use.
-            Assert.True(CInt(File.ReadAllLines(run.AppFile("Temp\pcGuardIT.PerfData.Mem.dat"))(0).Split(","c)(iSlot)) > 0)
+            Dim astrMem() As String = File.ReadAllLines(run.AppFile("Temp\pcGuardIT.PerfData.Mem.dat"))
+            Assert.True(CInt(astrMem(0).Split(","c)(iSlot)) > 0)
+            Assert.Equal("1", astrMem(1).Split(","c)(iSlot))
+            Assert.Equal("0", astrMem(1).Split(","c)(If(iSlot > 10, 0, 720)))
         End Using
     End Sub
 

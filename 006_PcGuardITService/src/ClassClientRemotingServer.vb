@@ -18,11 +18,9 @@ Public Class ClassClientRemotingServer
     Public Shared Function StartServer(ByRef _Channel As TcpChannel, ByRef objRemotingEventLogClass As gallelin.pcGuardITCommon.ClassClientRemotingLibrary, ByVal strPort As String) As String
 
 
-        Try
-            _Channel = New TcpChannel(CInt(strPort))
-            ChannelServices.RegisterChannel(_Channel)
-        Catch ex As Exception
-        End Try
+        ' A port that is in use or not a number throws to the caller, which reports it.
+        _Channel = New TcpChannel(CInt(strPort))
+        ChannelServices.RegisterChannel(_Channel)
 
         ' The well-known type is registered once: after a reload that moves the port, the channel on the new port serves it.
         If RemotingConfiguration.GetRegisteredWellKnownServiceTypes().Length = 0 Then

@@ -83,6 +83,7 @@ Public Class ClassEventLogEventHandler
 
         RemoveHandler myNewLog.EntryWritten, AddressOf EventLogHandler
         myNewLog.EnableRaisingEvents = False
+        myNewLog.Dispose()
 
         myNewLog = New EventLog
 
@@ -218,8 +219,9 @@ Public Class ClassEventLogEventHandler
             Catch
             End Try
 
-            Try
-                For i = 0 To ds.Tables(0).Rows.Count - 1
+            ' A row with an empty or badly typed column is skipped, and the later rows still load.
+            For i = 0 To ds.Tables(0).Rows.Count - 1
+                Try
                     clsEventLogEntry = New gallelin.pcGuardITCommon.ClassEventLogEntry
                     clsEventLogEntry.EntryType = ds.Tables(0).Rows(i).Item("EntryType")
                     clsEventLogEntry.DateTime = ds.Tables(0).Rows(i).Item("DateTime")
@@ -246,10 +248,10 @@ Public Class ClassEventLogEventHandler
                         'do nothing
                     End Try
 
-                Next
-            Catch
-                'do nothing
-            End Try
+                Catch
+                    'do nothing
+                End Try
+            Next
 
 
         Catch

@@ -29,8 +29,8 @@ Public Class ClassPcGuardITServiceCommon
     Friend bIsLicenseValid As Boolean = False
 
     ''' <summary>
-    ''' Returns False when SendMail returns False or throws an ApplicationException. Only the
-    ''' ApplicationException is logged as an error, and only success logs Mail_Done.
+    ''' Returns False when SendMail returns False or anything throws. Only an ApplicationException
+    ''' is logged as an error here, and only success logs Mail_Done.
     ''' </summary>
     Public Function SendMailToRecipient(ByRef objWMI As ClassWMI, Optional ByVal bUrgentFlag As Boolean = False) As Boolean
         ' sends the results to the mailrecipient
@@ -117,6 +117,7 @@ Public Class ClassPcGuardITServiceCommon
             End Try
         Catch ex As Exception
             ' error with mail
+            bRetVal = False
         End Try
         Return bRetVal
     End Function

@@ -256,7 +256,8 @@ Module ModuleCommon
             End Select
 
             ' Values that are not strings, such as DateTime and EventID, are turned into text by
-            ' the & operator; the casts do not alter the result.
+            ' the & operator; the casts do not alter the result. The texts that any program writes
+            ' into a log are HTML-encoded, so they show as text in the report.
             strTable = CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType( _
               CType(CType(CType(CType(CType(CType(CType( _
               CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType( _
@@ -299,7 +300,7 @@ Module ModuleCommon
               Object) & _
               _sFormatNormalStart, _
               Object) & _
-              Entry.Source, _
+              HttpUtility.HtmlEncode(Entry.Source), _
               Object) & _
               _sFormatNormalEnd, _
               Object) & _
@@ -312,7 +313,7 @@ Module ModuleCommon
               Object) & _
               _sFormatNormalStart, _
               Object) & _
-              Entry.Message, _
+              HttpUtility.HtmlEncode(Entry.Message), _
               Object) & _
               _sFormatNormalEnd, _
               Object) & _
@@ -325,7 +326,7 @@ Module ModuleCommon
               Object) & _
               _sFormatNormalStart, _
               Object) & _
-              Entry.Category, _
+              HttpUtility.HtmlEncode(Entry.Category), _
               Object) & _
               _sFormatNormalEnd, _
               Object) & _
@@ -351,7 +352,7 @@ Module ModuleCommon
               Object) & _
               _sFormatNormalStart, _
               Object) & _
-              Entry.UserName, _
+              HttpUtility.HtmlEncode(Entry.UserName), _
               Object) & _
               _sFormatNormalEnd, _
               Object) & _

@@ -42,6 +42,7 @@ Public Class PcGuardIT
     Public _bConfigLoaded As Boolean = False
     Private _bTimerEventInProgress As Boolean = False
     Private _bConfigNotLoadedMessageWritten As Boolean = False
+    Private _bReloadPending As Boolean = False
 
     Friend _strAppNameforEventLog As String = "pcGuardIT Client Service"
 
@@ -62,6 +63,10 @@ Public Class PcGuardIT
     Dim _arrRamValue(721) As Integer
     Dim _arrCpuCount(721) As Integer
     Dim _arrRamCount(721) As Integer
+    ''' <summary>
+    ''' The time of the last sample, from which the next one clears the slots passed between them.
+    ''' </summary>
+    Dim _dtLastSample As DateTime = DateTime.Now
 
 #Region "Constructor / Destructor / Main"
     Public Sub New()
@@ -173,9 +178,9 @@ Public Class PcGuardIT
 
     Private Sub ShutDownService()
         TimerService.Enabled = False
-        ' collClassEventLogEventHandler is created only during a successful load, so it is
-        ' skipped while the configuration is still missing.
-        If _bConfigLoaded Then
+        ' collClassEventLogEventHandler is created once the settings have loaded, so it is
+        ' skipped while the configuration is still missing, but saved after a failed reload.
+        If collClassEventLogEventHandler IsNot Nothing Then
             Dim objClassEventLogEventHandler As New ClassEventLogEventHandler
             For Each objClassEventLogEventHandler In collClassEventLogEventHandler
                 If collClassEventLogEventHandler(objClassEventLogEventHandler.LogFileName).SaveEventLogEntries = False Then
@@ -230,10 +235,10 @@ Public Class PcGuardIT
             _bConfigNotLoadedMessageWritten = False
         End If
 
+        ' A component that fails (the remoting server on a port in use) is reported, and the
+        ' service goes on with the rest; the next reload tries it again.
         If Not InitializeServiceComponents() Then
             _clsWriteToEventLog.WriteMessageToEventLog(gallelin.pcGuardITCommon.ClassWriteToEventLog.enuEventLogMessages.GeneralError, _strAppNameforEventLog, "Error initializing components", EventLogEntryType.Error)
-            LoadConfigFile = False
-            Exit Function
         End If
 
         If Not bReloadConfig Then
@@ -280,14 +285,17 @@ Public Class PcGuardIT
         ' TimerService is one-shot (AutoReset False). It is re-enabled only at the end of the
         ' handler, so ticks do not queue up behind a slow send.
         TimerService.Enabled = False
+        ' A tick that throws still re-arms the timer and clears the flag in the Finally below.
+        Try
 
         Dim bUrgentFlag As Boolean = False
 
         ' The marker file triggers a reload with bReloadConfig True, so the event log records
         ' a reload rather than a first load. A failed reload sets _bConfigLoaded to False,
-        ' which pauses sending.
-        If CheckForConfigChangedLogfile() Then
+        ' which pauses sending, and the next ticks reload until the settings load again.
+        If CheckForConfigChangedLogfile() Or _bReloadPending Then
             _bConfigLoaded = LoadConfigFile(True)
+            _bReloadPending = Not _bConfigLoaded
         End If
 
         ' While the license is invalid it is loaded again on every tick.
@@ -330,9 +338,11 @@ Public Class PcGuardIT
             End If
         End If
 
+        Finally
         TimerService.Enabled = True
         TimerService.Start()
         _bTimerEventInProgress = False
+        End Try
     End Sub
 
     Private Function GenerateMail(ByRef objWMI As gallelin.pcGuardITCommon.ClassWMI, Optional ByVal bUrgentFlag As Boolean = False) As Boolean
@@ -541,8 +551,8 @@ Public Class PcGuardIT
         intArrYPos = DateTime.Now.TimeOfDay.TotalMinutes \ 2
 
         ' Zeroing the next slot wipes the previous day's sum and count there before this day
-        ' reaches it. Each slot therefore holds only today's samples, and there is no separate
-        ' midnight reset.
+        ' reaches it. Slots that no sample reached, slot 0 after midnight among them, are
+        ' cleared by ClearSlotsSince, so each slot holds only one day's samples.
         Me._arrCpuValue(intArrYPos + 1) = 0
         Me._arrCpuCount(intArrYPos + 1) = 0
         ' Samples are summed, not stored. At the 30 second sampling rate a slot collects about
@@ -560,6 +570,23 @@ Public Class PcGuardIT
         Me._arrRamCount(intArrYPos + 1) = 0
         Me._arrRamValue(intArrYPos) += Math.Round(perfCounterRam.NextValue())
         Me._arrRamCount(intArrYPos) += 1
+    End Sub
+
+    ''' <summary>
+    ''' Clears the slots after the one of dtLast up to the current one, all of them after a day or
+    ''' more: no sample was taken there since, so they hold an older day's samples. This covers
+    ''' slot 0 after midnight and the slots passed while the service was stopped.
+    ''' </summary>
+    Private Sub ClearSlotsSince(ByVal dtLast As DateTime, ByVal arrValue() As Integer, ByVal arrCount() As Integer)
+        Dim intT As Int32 = dtLast.TimeOfDay.TotalMinutes \ 2
+        Dim intSteps As Int32 = (DateTime.Now.TimeOfDay.TotalMinutes \ 2 - intT + 721) Mod 721
+        If DateTime.Now.Subtract(dtLast).TotalDays >= 1 Then intSteps = 721
+        Do While intSteps > 0
+            intT = (intT + 1) Mod 721
+            arrValue(intT) = 0
+            arrCount(intT) = 0
+            intSteps -= 1
+        Loop
     End Sub
 
 
@@ -622,6 +649,9 @@ Public Class PcGuardIT
 
         bmp.Save((Application.StartupPath & "\Temp\CpuRaster.gif").Replace("\", "/"), System.Drawing.Imaging.ImageFormat.Gif)
         bmp.Dispose()
+        g.Dispose() : FontTicker.Dispose() : FontHour.Dispose()
+        BrushBlue.Dispose() : BrushPink.Dispose() : BrushWhite.Dispose() : BrushGray.Dispose()
+        _penLineBlue.Dispose() : _penLinePink.Dispose() : _penLineGray.Dispose()
     End Sub
 
     Private Sub DrawRamGraph()
@@ -675,6 +705,9 @@ Public Class PcGuardIT
 
         bmp.Save((Application.StartupPath & "\Temp\MemRaster.gif").Replace("\", "/"), System.Drawing.Imaging.ImageFormat.Gif)
         bmp.Dispose()
+        g.Dispose() : FontTicker.Dispose() : FontHour.Dispose()
+        BrushBlue.Dispose() : BrushPink.Dispose() : BrushWhite.Dispose() : BrushGray.Dispose()
+        _penLineBlue.Dispose() : _penLinePink.Dispose() : _penLineGray.Dispose()
 
     End Sub
 
@@ -687,7 +720,7 @@ Public Class PcGuardIT
 
             If File.Exists(Application.StartupPath & "\Temp\pcGuardIT.PerfData.Cpu.dat") Then
 
-                Dim sr As New StreamReader(Application.StartupPath & "\Temp\pcGuardIT.PerfData.Cpu.dat", False)
+                Using sr As New StreamReader(Application.StartupPath & "\Temp\pcGuardIT.PerfData.Cpu.dat", False)
 
                 ls = sr.ReadLine
                 Dim arrLs() As String = Strings.Split(ls, ",")
@@ -695,8 +728,8 @@ Public Class PcGuardIT
                 _intT = 0
                 ' The file holds two comma-separated lines, sums and then counts, for slots 0
                 ' to 720. The trailing empty field left by the writer is never read. On a
-                ' short line or a non-numeric field the exception is swallowed, and the slots
-                ' loaded so far keep their new values.
+                ' short line or a non-numeric field the exception is swallowed, the file is
+                ' closed, and the slots loaded so far keep their new values.
                 Do While _intT <= 720
                     Me._arrCpuValue(_intT) = CInt(arrLs(_intT))
                     _intT += 1
@@ -712,7 +745,8 @@ Public Class PcGuardIT
                 Loop
 
                 sr.Close()
-                sr = Nothing
+                End Using
+                ClearSlotsSince(File.GetLastWriteTime(Application.StartupPath & "\Temp\pcGuardIT.PerfData.Cpu.dat"), _arrCpuValue, _arrCpuCount)
             End If
 
         Catch ex As Exception
@@ -762,7 +796,7 @@ Public Class PcGuardIT
 
             If File.Exists(Application.StartupPath & "\Temp\pcGuardIT.PerfData.Mem.dat") Then
 
-                Dim sr As New StreamReader(Application.StartupPath & "\Temp\pcGuardIT.PerfData.Mem.dat", False)
+                Using sr As New StreamReader(Application.StartupPath & "\Temp\pcGuardIT.PerfData.Mem.dat", False)
 
                 ls = sr.ReadLine
                 Dim arrLs() As String = Strings.Split(ls, ",")
@@ -783,7 +817,8 @@ Public Class PcGuardIT
                 Loop
 
                 sr.Close()
-                sr = Nothing
+                End Using
+                ClearSlotsSince(File.GetLastWriteTime(Application.StartupPath & "\Temp\pcGuardIT.PerfData.Mem.dat"), _arrRamValue, _arrRamCount)
             End If
 
         Catch ex As Exception
@@ -831,6 +866,9 @@ Public Class PcGuardIT
     ''' LoadCpuCounter and LoadRamCounter.
     ''' </summary>
     Private Sub TimerPerformanceCounter_Elapsed(ByVal sender As Object, ByVal e As System.Timers.ElapsedEventArgs) Handles TimerPerformanceCounter.Elapsed
+        ClearSlotsSince(_dtLastSample, _arrCpuValue, _arrCpuCount)
+        ClearSlotsSince(_dtLastSample, _arrRamValue, _arrRamCount)
+        _dtLastSample = DateTime.Now
         SetCpuValue()
         SetRamValue()
         SaveCpuCounter()
