@@ -1,3 +1,5 @@
+Imports System.Runtime.Remoting.Channels
+Imports System.Runtime.Remoting.Channels.Tcp
 Imports gallelin.pcGuardITCommon
 Imports Xunit
 
@@ -48,7 +50,14 @@ Public Class EnterpriseServerTests
             clsEvent.Source = "src"
             clsEvent.EventID = "7"
             clsEvent.Message = "it's stored"
-            Assert.True(ClassRemotingClient.SendEventToRemotingServer("127.0.0.1", strPort, clsEvent))
+            ' The caller holds a "tcp" channel of its own, as the service does.
+            Dim chnOwn As New TcpChannel
+            ChannelServices.RegisterChannel(chnOwn, False)
+            Try
+                Assert.True(ClassRemotingClient.SendEventToRemotingServer("127.0.0.1", strPort, clsEvent))
+            Finally
+                ChannelServices.UnregisterChannel(chnOwn)
+            End Try
             Assert.Equal("Application|client01|Error|20261215101112|src|7|it's stored", Assert.Single(run.Query("SELECT EventLogType, SendingMachineName, EntryType, [DateTime], Source, EventID, Message FROM events")))
         End Using
     End Sub

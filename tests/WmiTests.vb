@@ -42,6 +42,22 @@ Public Class WmiTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub AdapterWithoutGatewayIsListed()
+        Shell("ip link add pgtest0 type veth peer name pgtest1 && ip addr add 10.211.77.1/24 dev pgtest0 && ip link set pgtest1 up && ip link set pgtest0 up")
+        Try
+            Dim clsAdapter As ClassNetworkInfo = Nothing
+            Assert.True(ServiceRun.WaitFor(Function()
+                                               clsAdapter = ClassNetwork.GetNetworkInfo().Cast(Of ClassNetworkInfo)().FirstOrDefault(Function(a) a.Description = "pgtest0")
+                                               Return clsAdapter IsNot Nothing
+                                           End Function, 10))
+            Assert.Equal("10.211.77.1", clsAdapter.IpAddress)
+            Assert.Equal("", clsAdapter.StandardGateway)
+        Finally
+            Shell("ip link del pgtest0")
+        End Try
+    End Sub
+
     Private Shared Function MaskBits(ByVal strMask As String) As Integer
         Dim iBits As Integer = 0
         For Each strPart As String In strMask.Split("."c)

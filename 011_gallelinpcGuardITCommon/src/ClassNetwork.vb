@@ -36,7 +36,8 @@ Public Class ClassNetwork
                     clsNetwork.MacAddress = objAdapConfigColInstance.Item("MacAddress").ToString
                     clsNetwork.NetworkName = objAdapConfigColInstance.Item("__SERVER").ToString
                     strIps = objAdapConfigColInstance.Item("DefaultIpGateway")
-                    clsNetwork.StandardGateway = strIps(0)
+                    ' An adapter without a default gateway is listed with none.
+                    If strIps IsNot Nothing Then clsNetwork.StandardGateway = strIps(0)
                     strIps = objAdapConfigColInstance.Item("IPSubnet")
                     clsNetwork.SubnetMask = strIps(0)
                     clsReturn.Add(clsNetwork, clsNetwork.MacAddress)

@@ -267,9 +267,10 @@
 
     Public Function LoadProperties() As Boolean
         LoadProperties = True
+        Dim xWriter As System.IO.FileStream = Nothing
         Try
             Dim clsTempProperties As New ClassPcGuardITProperties
-            Dim xWriter As New System.IO.FileStream(Windows.Forms.Application.StartupPath & "\" & "pcGuardIT.Properties.xml", IO.FileMode.Open, IO.FileAccess.Read)
+            xWriter = New System.IO.FileStream(Windows.Forms.Application.StartupPath & "\" & "pcGuardIT.Properties.xml", IO.FileMode.Open, IO.FileAccess.Read)
             Dim xs As New System.Xml.Serialization.XmlSerializer(clsTempProperties.GetType())
             clsTempProperties = xs.Deserialize(xWriter)
             _strKeyUserID = clsTempProperties.KeyUserID
@@ -307,6 +308,8 @@
         Catch ex As Exception
             LoadProperties = False
             Try
+                ' A file that could not be read is closed again.
+                xWriter.Close()
             Catch ex2 As Exception
             End Try
         End Try

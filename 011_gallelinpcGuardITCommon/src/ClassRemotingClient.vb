@@ -21,7 +21,9 @@ Public Class ClassRemotingClient
         Catch ex As Exception
         End Try
         clsChannel.StopListening(Nothing)
-        Channels.ChannelServices.UnregisterChannel(clsChannel)
+        ' Unregistered only if it was registered: with a "tcp" channel of the caller's own, or a
+        ' call at the same time, the registration above fails and the call goes through that one.
+        If Array.IndexOf(Channels.ChannelServices.RegisteredChannels, clsChannel) >= 0 Then Channels.ChannelServices.UnregisterChannel(clsChannel)
         clsChannel = Nothing
         clsClientRemoting = Nothing
         Return bReturn
@@ -46,7 +48,7 @@ Public Class ClassRemotingClient
         Catch ex As Exception
         End Try
         clsChannel.StopListening(Nothing)
-        Channels.ChannelServices.UnregisterChannel(clsChannel)
+        If Array.IndexOf(Channels.ChannelServices.RegisteredChannels, clsChannel) >= 0 Then Channels.ChannelServices.UnregisterChannel(clsChannel)
         clsChannel = Nothing
         clsServerRemoting = Nothing
         Return bReturn
@@ -71,7 +73,7 @@ Public Class ClassRemotingClient
         Catch ex As Exception
         End Try
         clsChannel.StopListening(Nothing)
-        Channels.ChannelServices.UnregisterChannel(clsChannel)
+        If Array.IndexOf(Channels.ChannelServices.RegisteredChannels, clsChannel) >= 0 Then Channels.ChannelServices.UnregisterChannel(clsChannel)
         clsChannel = Nothing
         clsServerRemoting = Nothing
         Return bReturn
@@ -96,7 +98,7 @@ Public Class ClassRemotingClient
         Catch ex As Exception
         End Try
         clsChannel.StopListening(Nothing)
-        Channels.ChannelServices.UnregisterChannel(clsChannel)
+        If Array.IndexOf(Channels.ChannelServices.RegisteredChannels, clsChannel) >= 0 Then Channels.ChannelServices.UnregisterChannel(clsChannel)
         clsChannel = Nothing
         clsServerRemoting = Nothing
         Return bReturn
@@ -122,7 +124,7 @@ Public Class ClassRemotingClient
         Catch ex As Exception
         End Try
         clsChannel.StopListening(Nothing)
-        Channels.ChannelServices.UnregisterChannel(clsChannel)
+        If Array.IndexOf(Channels.ChannelServices.RegisteredChannels, clsChannel) >= 0 Then Channels.ChannelServices.UnregisterChannel(clsChannel)
         clsChannel = Nothing
         clsClientRemoting = Nothing
         Return strReturn
@@ -154,7 +156,7 @@ Public Class ClassRemotingClient
         Catch ex As Exception
         End Try
         clsChannel.StopListening(Nothing)
-        Channels.ChannelServices.UnregisterChannel(clsChannel)
+        If Array.IndexOf(Channels.ChannelServices.RegisteredChannels, clsChannel) >= 0 Then Channels.ChannelServices.UnregisterChannel(clsChannel)
         clsChannel = Nothing
         clsClientRemoting = Nothing
         Return clsReturn

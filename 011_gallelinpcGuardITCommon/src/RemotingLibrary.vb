@@ -109,6 +109,8 @@ Public Class ClassServerServiceRemotingLibrary : Inherits MarshalByRefObject
                 AddTextParameter(cmdOdbcCommand, clsEventLogEntry.Message)
                 cmdOdbcCommand.ExecuteNonQuery()
                 connToDb.Dispose()
+                ' The next call on this object opens a new connection.
+                connToDb = Nothing
                 cmdOdbcCommand.Dispose()
             End If
             StoreEvent = CBool(blnSuccess)
@@ -150,8 +152,8 @@ Public Class ClassServerServiceRemotingLibrary : Inherits MarshalByRefObject
                     If clsDataBase.DoesKeyExistInTable(connToDb, "clients", "NetworkName", clsMachineInfo.NetworkName) = False Then
                         strInsertDateTime = clsCommon.ConvertDateStringToInternalFormat(Now.ToShortDateString() & " " & Now.ToLongTimeString)
                         strSql = "INSERT INTO clients ( NetworkName,EntryDateTime ) VALUES (?,? )"
-                        ' An insert failure is swallowed. The UPDATE still runs, and the method
-                        ' still returns True.
+                        ' After an insert failure the UPDATE still runs, and the method returns
+                        ' False.
                         Try
                             cmdOdbcCommand.Connection = connToDb
                             cmdOdbcCommand.CommandText = strSql
@@ -160,6 +162,7 @@ Public Class ClassServerServiceRemotingLibrary : Inherits MarshalByRefObject
                             cmdOdbcCommand.ExecuteNonQuery()
                             cmdOdbcCommand.Dispose()
                         Catch exOdbc As Exception
+                            blnSuccess = False
                         End Try
                     End If
 
@@ -188,17 +191,17 @@ Public Class ClassServerServiceRemotingLibrary : Inherits MarshalByRefObject
                     ' the server clock.
                     AddTextParameter(cmdUpdate, clsCommon.ConvertDateStringToInternalFormat(clsMachineInfo.LastConnectDateTime))
                     AddTextParameter(cmdUpdate, clsMachineInfo.NetworkName)
-                    ' Update errors are swallowed too, so the return value only reflects whether a
-                    ' connection was available.
+                    ' An update error makes the method return False too.
                     Try
                         cmdUpdate.Connection = connToDb
                         cmdUpdate.CommandText = strSql
                         cmdUpdate.ExecuteNonQuery()
                         cmdUpdate.Dispose()
                     Catch exOdbc As Exception
-
+                        blnSuccess = False
                     End Try
                     connToDb.Dispose()
+                    connToDb = Nothing
                 End If
             End If
             StoreClient = CBool(blnSuccess)
@@ -243,6 +246,7 @@ Public Class ClassServerServiceRemotingLibrary : Inherits MarshalByRefObject
                         cmdOdbcCommand.ExecuteNonQuery()
                         cmdOdbcCommand.Dispose()
                     Catch exOdbc As Exception
+                        blnSuccess = False
                     End Try
                 End If
 
@@ -276,8 +280,10 @@ Public Class ClassServerServiceRemotingLibrary : Inherits MarshalByRefObject
                     cmdUpdate.ExecuteNonQuery()
                     cmdUpdate.Dispose()
                 Catch exOdbc As Exception
+                    blnSuccess = False
                 End Try
                 connToDb.Dispose()
+                connToDb = Nothing
             End If
             StoreNetworkInfo = CBool(blnSuccess)
         Catch exc As Exception
