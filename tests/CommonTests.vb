@@ -4,7 +4,7 @@ Imports gallelin.pcGuardITCommon
 Imports gallelin.UserControlLibrary
 Imports Xunit
 
-''' <summary>The rules of the common library (011) that the service and the plug-ins rest on.</summary>
+''' <summary>The rules of the common library (011) and the control library (001) that the service and the plug-ins rest on.</summary>
 Public Class CommonTests
     Implements IDisposable
 
@@ -147,6 +147,18 @@ Public Class CommonTests
         Finally
             File.WriteAllText(strList, strOriginal)
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub NewImageButtonShowsOnlyTheControlOfItsMode()
+        Using frm As New Form
+            Dim btn As New ImageButton
+            btn.Text = "Save"
+            frm.Controls.Add(btn)
+            frm.Show()
+            Assert.True(CType(Member(btn, "ButtonLabel"), Label).Visible)
+            Assert.False(CType(Member(btn, "ButtonTemplate"), Button).Visible)
+        End Using
     End Sub
 
 End Class

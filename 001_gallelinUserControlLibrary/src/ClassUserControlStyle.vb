@@ -32,7 +32,7 @@ Option Strict
 
     ''' <summary>
     ''' Every new style instance creates its own ImageButton control here, even if it is never
-    ''' shown.
+    ''' shown. A control cannot be serialized, so a serialized style leaves it out.
     ''' </summary>
-    Public ButtonTemplate As New ImageButton
+    <NonSerialized()> Public ButtonTemplate As New ImageButton
 End Class

@@ -24,6 +24,8 @@ Public Sub New()
 
     ' Lets BackColor be set to Transparent, which matches the transparent inner label.
     Me.SetStyle(ControlStyles.SupportsTransparentBackColor, True)
+    ' Shows the inner control of the starting mode until GraphicsMode is set.
+    Me.GraphicsMode = _enuGraphicsMode
 End Sub
 
 #End Region
