@@ -32,6 +32,16 @@ Public Class SetupTests
     End Sub
 
     <Fact>
+    Public Sub StatusFormShowsTheStepReached()
+        Using frm As New gallelin.pcGuardITSetupLibrary.FormServiceSetupStatus
+            frm.ProgressMax = 5
+            frm.ProgressValue = 2
+            Assert.Equal(2, frm.ProgressValue)
+            Assert.Equal(2, CType(Member(frm, "ProgressBarSetupStatus"), System.Windows.Forms.ProgressBar).Value)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TrayComponentShowsItsIcon()
         Using tray As New gallelin.pcGuardITSystemTray.ComponentSystemTrayLibrary
             Dim icon As System.Windows.Forms.NotifyIcon = CType(Member(tray, "NotifyIconServiceStatus"), System.Windows.Forms.NotifyIcon)

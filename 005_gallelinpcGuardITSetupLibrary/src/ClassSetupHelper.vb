@@ -45,23 +45,28 @@
         _objFormSetupStatus.Show()
 
         _objFormSetupStatus.AddStatusText("Getting data from pcGuardIT installer.")
-        _objFormSetupStatus.ProgressValue += _objFormSetupStatus.ProgressValue
+        _objFormSetupStatus.ProgressValue += 1
         If _strSetupCommandLine <> "" Then
             _objFormSetupStatus.AddStatusText("Try to start pcGuardIT System Tray application.")
-            _objFormSetupStatus.ProgressValue += _objFormSetupStatus.ProgressValue
+            _objFormSetupStatus.ProgressValue += 1
             ' Shell runs the whole string as a command line and returns without waiting for the
             ' program.
             Shell(_strSetupCommandLine)
         End If
         _objFormSetupStatus.AddStatusText("Try to start pcGuardIT Service.")
-        _objFormSetupStatus.ProgressValue += _objFormSetupStatus.ProgressValue
+        _objFormSetupStatus.ProgressValue += 1
         ' Start only requests the start and does not wait for the Running state. An exception here
-        ' is not caught and reaches the installer.
-        Me.ServiceControllerPcGuardIT.Start()
+        ' closes the status form and reaches the installer.
+        Try
+            Me.ServiceControllerPcGuardIT.Start()
+        Catch
+            _objFormSetupStatus.Dispose()
+            Throw
+        End Try
         _objFormSetupStatus.AddStatusText("pcGuardIT should be started now.")
-        _objFormSetupStatus.ProgressValue += _objFormSetupStatus.ProgressValue
+        _objFormSetupStatus.ProgressValue += 1
         _objFormSetupStatus.AddStatusText("Resuming pcGuardIT Setup.")
-        _objFormSetupStatus.ProgressValue += _objFormSetupStatus.ProgressValue
+        _objFormSetupStatus.ProgressValue += 1
         _objFormSetupStatus.Hide()
         _objFormSetupStatus.Dispose()
 
@@ -80,9 +85,9 @@
         _objFormSetupStatus.Show()
 
         _objFormSetupStatus.AddStatusText("Getting data from pcGuardIT installer.")
-        _objFormSetupStatus.ProgressValue += _objFormSetupStatus.ProgressValue
+        _objFormSetupStatus.ProgressValue += 1
         _objFormSetupStatus.AddStatusText("Try to stop pcGuardIT service.")
-        _objFormSetupStatus.ProgressValue += _objFormSetupStatus.ProgressValue
+        _objFormSetupStatus.ProgressValue += 1
         Try
             ' Stop throws when the service is not running or not installed. The message is logged
             ' and uninstall goes on.
@@ -91,7 +96,7 @@
             _objFormSetupStatus.AddStatusText("Error while trying to stop the service pcGuardIT.")
         End Try
         _objFormSetupStatus.AddStatusText("Try to get pcGuardIT Enterprise Manager process informations.")
-        _objFormSetupStatus.ProgressValue += _objFormSetupStatus.ProgressValue
+        _objFormSetupStatus.ProgressValue += 1
         Try
             ' The name has no .exe extension. With no match the array is empty and nothing is
             ' killed. If one Kill throws, the rest of that list is skipped.
@@ -99,28 +104,28 @@
             Process.GetProcessesByName("pcGuardITEnterpriseManager")
             For Each _objProcess In _objProcessCollection
                 _objFormSetupStatus.AddStatusText("Try to terminate pcGuardIT Enterprise Manager process.")
-                _objFormSetupStatus.ProgressValue += _objFormSetupStatus.ProgressValue
+                _objFormSetupStatus.ProgressValue += 1
                 _objProcess.Kill()
             Next
         Catch
             _objFormSetupStatus.AddStatusText("Error while trying to terminate running pcGuardIT Enterprise Manager.")
         End Try
         _objFormSetupStatus.AddStatusText("Try to get pcGuardIT System Tray process informations.")
-        _objFormSetupStatus.ProgressValue += _objFormSetupStatus.ProgressValue
+        _objFormSetupStatus.ProgressValue += 1
         Try
 
             Dim _objProcessCollection As Process() = System.Diagnostics.Process.GetProcessesByName("pcGuardITSystemTray")
             Process.GetProcessesByName("pcGuardITSystemTray")
             For Each _objProcess In _objProcessCollection
                 _objFormSetupStatus.AddStatusText("Try to terminate pcGuardIT System Tray process.")
-                _objFormSetupStatus.ProgressValue += _objFormSetupStatus.ProgressValue
+                _objFormSetupStatus.ProgressValue += 1
                 _objProcess.Kill()
             Next
         Catch
             _objFormSetupStatus.AddStatusText("Error while terminating running pcGuardIT SystemTray.")
         End Try
         _objFormSetupStatus.AddStatusText("Resuming pcGuardIT Setup.")
-        _objFormSetupStatus.ProgressValue += _objFormSetupStatus.ProgressValue
+        _objFormSetupStatus.ProgressValue += 1
         _objFormSetupStatus.Hide()
         _objFormSetupStatus.Dispose()
 

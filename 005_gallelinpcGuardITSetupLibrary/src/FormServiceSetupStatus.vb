@@ -35,13 +35,14 @@ Partial Public Class FormServiceSetupStatus
     End Property
     Public Property ProgressValue() As Integer
         Get
-            Return Me._intPorgressMax
+            Return Me._intPorgressValue
         End Get
         Set(ByVal Value As Integer)
             Me._intPorgressValue = Value
             Me.ProgressBarSetupStatus.Maximum = Me._intPorgressMax
             Me.ProgressBarSetupStatus.Minimum = Me._intPorgressMin
-            Me.ProgressBarSetupStatus.Value = Me._intPorgressMax
+            ' More steps than planned (several processes ended) keep the bar full.
+            Me.ProgressBarSetupStatus.Value = Math.Min(Me._intPorgressValue, Me._intPorgressMax)
             Me.Refresh()
         End Set
     End Property
