@@ -187,6 +187,10 @@ Public Class PlugInTests
         Dim strThemes As String = ManagerRun.StartupFile("pcGuardIT.GuiThemes.xml")
         Dim strThemesBefore As String = File.ReadAllText(strThemes)
         Dim strSettings As String = ManagerRun.StartupFile("pcGuardIT.Properties.xml")
+        Dim strLogFolder As String = NewTempFolder()
+        For Each strLog As String In {"OptLogA", "OptLogB", "OptLogC"}
+            Run("pgEvent.exe", strLogFolder, "/L=" & strLog, "/S=" & strLog & "Source", "/M=one")
+        Next
         Try
             Dim clsStored As New ClassPcGuardITProperties
             clsStored.MailTo = "admin@localhost"
@@ -218,6 +222,17 @@ Public Class PlugInTests
             Invoke(options, "LabelOptionsSave_Click", Nothing, EventArgs.Empty)
             Assert.Equal(strBefore, File.ReadAllText(strSettings))
             Assert.False(File.Exists(ManagerRun.StartupFile("Temp/pcGuardIT.ConfigurationChanged.tmp")))
+            ' With remoting off, the two ports show why.
+            Assert.Equal(Drawing.Color.MistyRose, field("TextBoxPgClientIpPort").BackColor)
+            Assert.Equal(Drawing.Color.MistyRose, field("TextBoxPgServerIpPort").BackColor)
+
+            ' The user-name switch empties the filter of every log that has one; the first log has none.
+            Environment.SetEnvironmentVariable("MONO_EVENTLOG_TYPE", "local:" & strLogFolder)
+            Dim astrLogs() As String = EventLog.GetEventLogs().Select(Function(l) l.Log).ToArray()
+            For Each strLog As String In astrLogs.Skip(1)
+                File.WriteAllText(ManagerRun.StartupFile("pcGuardIT.EventLogConfiguration." & strLog & ".xml"), "<EventLogConfiguration />")
+            Next
+            CType(field("CheckBoxConsiderUserName"), CheckBox).Checked = True
 
             ' Corrected: the settings, the days, the hidden password and the chosen theme are saved.
             field("TextBoxPgClientIpPort").Text = "15122"
@@ -240,6 +255,9 @@ Public Class PlugInTests
             Assert.Equal("15122", clsSaved.ClientServerPort)
             Assert.Equal("1010000", clsSaved.LogSendDays)
             Assert.Equal("18:30", CDate(clsSaved.LogTimeToSend).ToString("HH:mm"))
+            For Each strLog As String In astrLogs.Skip(1)
+                Assert.Equal("", File.ReadAllText(ManagerRun.StartupFile("pcGuardIT.EventLogConfiguration." & strLog & ".xml")))
+            Next
 
             ' The manager starts with the chosen theme next time.
             Dim frmNext As pcGuardITEnterpriseManager.FormMain = manager.Show()
@@ -248,6 +266,10 @@ Public Class PlugInTests
             File.WriteAllText(strThemes, strThemesBefore)
             File.Delete(strSettings)
             File.Delete(ManagerRun.StartupFile("Temp/pcGuardIT.EntConfigurationChanged.tmp"))
+            For Each strLog As String In {"OptLogA", "OptLogB", "OptLogC"}
+                File.Delete(ManagerRun.StartupFile("pcGuardIT.EventLogConfiguration." & strLog & ".xml"))
+            Next
+            Directory.Delete(strLogFolder, True)
         End Try
     End Sub
 

@@ -115,20 +115,6 @@ Partial Public Class UserControlClientOptions
 
         bok = True
 
-        ' Client and server port may not be the same text. This check runs even when remoting is
-        ' off. The remoting block below sets the same two backgrounds again, so it decides their
-        ' final colour.
-        If Me.TextBoxPgClientIpPort.Text = Me.TextBoxPgServerIpPort.Text Then
-            Me.TextBoxPgClientIpPort.BackColor = Color.MistyRose
-            Me.TextBoxPgServerIpPort.BackColor = Color.MistyRose
-            bok = False
-        Else
-            ' Resets the highlight so a field corrected since the last attempt loses its red
-            ' background.
-            Me.TextBoxPgClientIpPort.BackColor = UserControlStyle.ColorMiddleLight
-            Me.TextBoxPgServerIpPort.BackColor = UserControlStyle.ColorMiddleLight
-        End If
-
         ' Syslog address and port are required only while syslog is enabled. When it is off, any
         ' earlier highlight is cleared.
         If Me.CheckBoxCommSyslog.Checked Then
@@ -180,6 +166,14 @@ Partial Public Class UserControlClientOptions
             Me.TextBoxPgClientIpPort.BackColor = UserControlStyle.ColorMiddleLight
         End If
 
+        ' Client and server port may not be the same text. This check runs even when remoting is
+        ' off, after the remoting block, so the highlight of two equal ports stays.
+        If Me.TextBoxPgClientIpPort.Text = Me.TextBoxPgServerIpPort.Text Then
+            Me.TextBoxPgClientIpPort.BackColor = Color.MistyRose
+            Me.TextBoxPgServerIpPort.BackColor = Color.MistyRose
+            bok = False
+        End If
+
         Dim aEventLogs As System.Diagnostics.EventLog
 
         ' Nothing is saved, and no theme or config-changed log is written, while any required
@@ -195,10 +189,11 @@ Partial Public Class UserControlClientOptions
                     For Each aEventLogs In evLogs
                         ' Empties the per-log configuration file for each event log, e.g.
                         ' "pcGuardIT.EventLogConfiguration.Application.xml" in the startup folder.
-                        ' FileMode.Truncate throws if the file does not exist. The catch then ends
-                        ' the loop, so the files of any later logs are left as they are.
-                        fs = New IO.FileStream(Application.StartupPath + "\pcGuardIT.EventLogConfiguration." & aEventLogs.Log.ToString() & ".xml", IO.FileMode.Truncate)
-                        fs.Close()
+                        ' A log without a file is passed over (FileMode.Truncate needs the file).
+                        If IO.File.Exists(Application.StartupPath + "\pcGuardIT.EventLogConfiguration." & aEventLogs.Log.ToString() & ".xml") Then
+                            fs = New IO.FileStream(Application.StartupPath + "\pcGuardIT.EventLogConfiguration." & aEventLogs.Log.ToString() & ".xml", IO.FileMode.Truncate)
+                            fs.Close()
+                        End If
                     Next
                     aEventLogs.Dispose()
                     evLogs = Nothing
