@@ -124,6 +124,10 @@ Public Class PlugInTests
         ClickCell(list, intWarning, 6)
         ClickCell(list, intFirst, 0)
         ClickCell(list, intFirst, 6)
+        ' A write that fails keeps the changes unsaved, and the next Save writes them.
+        Directory.CreateDirectory(ManagerRun.StartupFile("pcGuardIT.EventLogConfiguration.ViewLog.xml"))
+        Invoke(viewer, "LabelEventSave_Click", Nothing, EventArgs.Empty)
+        Directory.Delete(ManagerRun.StartupFile("pcGuardIT.EventLogConfiguration.ViewLog.xml"))
         Invoke(viewer, "LabelEventSave_Click", Nothing, EventArgs.Empty)
         Assert.True(File.Exists(ManagerRun.StartupFile("Temp/pcGuardIT.ConfigurationChanged.tmp")))
 

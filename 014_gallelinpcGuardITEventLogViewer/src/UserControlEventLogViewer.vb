@@ -281,7 +281,7 @@ Public Class UserControlEventLogViewer
             frmProgressBar.ProgressBarSmall.Value = 0
 
             'set the X/Y ratio
-            Dim ControlLocation As Point = New Point(Me.Top, Me.Left)
+            Dim ControlLocation As Point = New Point(Me.Left, Me.Top)
             ControlLocation = Me.PointToScreen(ControlLocation)
 
             'set the location for the info windows
@@ -354,7 +354,7 @@ Public Class UserControlEventLogViewer
             Else
 
                 'show all subitems
-                For intCounter = 0 To GlItem.SubItems.Count
+                For intCounter = 0 To GlItem.SubItems.Count - 1
 
                     'investigate the subitem
                     If GlItem.SubItems.Item(intCounter).Selected = True Then
@@ -425,11 +425,6 @@ Public Class UserControlEventLogViewer
 
                     'file needs to be rewritten
                     bFileIsNeedToBewQritten = True
-
-                    'refresh the value
-                    GLItem.Tag.Checked = GLItem.SubItems.Item(0).Checked
-                    ' The Tag now holds the saved state, so the next save compares against it.
-                    GLItem.Tag.Urgent = GLItem.SubItems.Item(6).Checked
                 End If
 
             Catch ex As Exception
@@ -470,7 +465,12 @@ Public Class UserControlEventLogViewer
                 ' The file name includes the log currently in EventLogReader, so each log keeps
                 ' its own configuration.
                 DataSet.WriteXml(Application.StartupPath & "\pcGuardIT.EventLogConfiguration." & EventLogReader.Log.ToString & ".xml")
-                ' Runs only when WriteXml did not throw.
+                ' Runs only when WriteXml did not throw: the Tags now hold the saved state, so the
+                ' next save compares against it. After a failed write the next save writes again.
+                For Each GLItem In AllGLItems
+                    GLItem.Tag.Checked = GLItem.SubItems.Item(0).Checked
+                    GLItem.Tag.Urgent = GLItem.SubItems.Item(6).Checked
+                Next
                 ClassCommon.CreateConfigChangedLogfile(False)
             Catch ex As Exception
 
@@ -560,7 +560,7 @@ Public Class UserControlEventLogViewer
             Dim intPointY As Integer
 
             'get the X and Y values
-            Dim ControlLocation As Point = New Point(Me.Top, Me.Left)
+            Dim ControlLocation As Point = New Point(Me.Left, Me.Top)
             ControlLocation = Me.PointToScreen(ControlLocation)
 
             ' Places the popup 16 pixels right of and above the cursor.
