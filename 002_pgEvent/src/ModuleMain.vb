@@ -40,8 +40,8 @@ Module ModuleMain
 
         ' Get Parameter
         strArguments = Environment.GetCommandLineArgs()
-        ' The result is ignored, so the process exit code does not reflect success or failure.
-        CommandLineParser(strArguments)
+        ' A failed parse or write ends the process with exit code 1, so calling scripts can tell.
+        If Not CommandLineParser(strArguments) Then Environment.ExitCode = 1
     End Sub
 
     Private Function CommandLineParser(ByVal strArguments() As String) As Boolean
@@ -325,6 +325,7 @@ Module ModuleMain
 
         Catch ex As Exception
             DisplayErrorMessage("while inserting entry in EventLog file: " & ex.Message)
+            If objEventLog IsNot Nothing Then objEventLog.Dispose()
         End Try
 
     End Function
@@ -340,8 +341,8 @@ Module ModuleMain
             objEventLogs = EventLog.GetEventLogs
             For Each objEventLog In objEventLogs
                 Console.WriteLine(objEventLog.Log)
+                objEventLog.Dispose()
             Next
-            objEventLog.Dispose()
             objEventLogs = Nothing
 
         Catch ex As Exception
