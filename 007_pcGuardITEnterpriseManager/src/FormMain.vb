@@ -182,7 +182,7 @@ Partial Public Class FormMain
         Else
             ' Controls that are not templates skip licensing and are always added to the panel.
             bControlNeedsLicense = True
-            SetSplashscreenText("Module """ & strControl & """")
+            SetSplashscreenText("Module """ & ControlName & """")
             NewPlugin = New UserControl
 
             NewPlugin = CType(asm.CreateInstance(ControlName), UserControl)
@@ -198,14 +198,20 @@ Partial Public Class FormMain
             arrControlInformation(intControlInformationIndex) = strControl + ";" + strDescription + ";" + "---;---;---"
         End If
 
+        ' The key must equal the button text (both first 20 characters), because
+        ' ImageLabel_Clicked looks modules up by sender.Text. Two names sharing their first 20
+        ' characters make Add throw before the module gets a panel entry or button, and the load
+        ' loop reports that module as failed.
+        colLoadedPlugIns.Add(NewPlugin, Strings.Left(strControl, 20))
+
         Me.SetFormMinSize(NewPlugin.AutoScrollMinSize)
 
         NewPlugin.Location = New Point(0, 0)
         NewPlugin.Dock = DockStyle.Fill
 
-        ' The first non-licence module to load becomes the one shown at startup; licence modules
-        ' never start visible.
-        If _bIsCurrentControlSet = False And Not (arrControlType(2) = "license") Then
+        ' The first non-licence module to load that gets a panel entry becomes the one shown at
+        ' startup; licence modules never start visible.
+        If _bIsCurrentControlSet = False And Not (arrControlType(2) = "license") And bControlNeedsLicense Then
             NewPlugin.Visible = True
 
             LabelControlName.Text = " " & strDescription
@@ -217,7 +223,7 @@ Partial Public Class FormMain
         End If
 
         ' Unlicensed modules get no panel entry or button but are still stored in colLoadedPlugIns
-        ' below.
+        ' above.
         If bControlNeedsLicense = True Then
             PanelContainer.Controls.Add(NewPlugin)
 
@@ -256,10 +262,6 @@ Partial Public Class FormMain
                 AddHandler NewImageLabel.Click, AddressOf ImageLabel_Clicked
             End If
         End If
-        ' The key must equal the button text (both first 20 characters), because
-        ' ImageLabel_Clicked looks modules up by sender.Text. Two names sharing their first 20
-        ' characters make Add throw, and the load loop reports that module as failed.
-        colLoadedPlugIns.Add(NewPlugin, Strings.Left(strControl, 20))
     End Sub
 
     Private Sub RefreshLicenses(ByVal _strPluginName As String, ByVal _strModuleID As String)
