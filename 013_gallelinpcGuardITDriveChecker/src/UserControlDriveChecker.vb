@@ -202,14 +202,14 @@ Public Class UserControlDriveChecker
             Dim wmi As New ClassWMI(True, True, True, False)
 
             ' Replaces the collection with fresh WMI data before the saved entries are merged in.
-            ' If anything here throws, the exception is swallowed and the list is rebuilt from
-            ' whatever glColDrives holds.
             glColDrives = wmi.DriveInformation
 
             'now merge the two collections
             ClassCommon.LoadDriveEntries(glColDrives, True)
         Catch ex As Exception
-
+            ' Without this machine's drives the saved ones are still listed, so a Save keeps them.
+            glColDrives = New Collection
+            ClassCommon.LoadDriveEntries(glColDrives, True)
         End Try
 
     End Sub

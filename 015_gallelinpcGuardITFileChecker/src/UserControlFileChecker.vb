@@ -249,10 +249,15 @@ Public Class UserControlFileChecker
 
             subFilename = New GLSubItem
             subFilename.Text = _strFileName
-            filRawData = New FileInfo(_strFileName)
+            ' A path that is not valid is shown as a missing file, with all its columns.
+            Try
+                filRawData = New FileInfo(_strFileName)
+            Catch exPath As Exception
+                filRawData = Nothing
+            End Try
 
             ' A missing file is kept in the list but shown in dark red.
-            If Not filRawData.Exists Then
+            If filRawData Is Nothing OrElse Not filRawData.Exists Then
                 bFileExists = False
                 itmFile.ForeColor = Color.DarkRed
             Else
