@@ -137,7 +137,15 @@ Public Class PlugInTests
         Assert.Equal({"Information 1 False False", "Information 2 False False", "Warning 1 True True"},
                      ds.Tables(0).Rows.Cast(Of DataRow)().Select(Function(r) r("EntryType") & " " & r("EventID") & " " & r("Checked") & " " & r("Urgent")).OrderBy(Function(k) k).ToArray())
 
-        ' Refresh reads the saved filter back.
+        ' Refresh reads the saved filter back, past a row without a user name.
+        Dim drBad As DataRow = ds.Tables(0).NewRow
+        For Each strColumn As String In {"EntryType", "DateTime", "Source", "Category", "EventID", "MachineName", "Message"}
+            drBad(strColumn) = "9"
+        Next
+        drBad("Checked") = False
+        drBad("Urgent") = False
+        ds.Tables(0).Rows.InsertAt(drBad, 0)
+        ds.WriteXml(ManagerRun.StartupFile("pcGuardIT.EventLogConfiguration.ViewLog.xml"))
         Invoke(viewer, "LabelEventRefresh_Click", Nothing, EventArgs.Empty)
         Assert.Equal({"Information 1 False False", "Information 2 False False", "Warning 1 True True"},
                      list.Items.Cast(Of GLItem)().Select(Function(i) i.SubItems(1).Text & " " & i.SubItems(4).Text & " " & i.SubItems(0).Checked & " " & i.SubItems(6).Checked).OrderBy(Function(k) k).ToArray())

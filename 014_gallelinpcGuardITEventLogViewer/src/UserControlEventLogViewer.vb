@@ -505,6 +505,8 @@ Public Class UserControlEventLogViewer
             End Try
 
             For intCount = 0 To DataSet.Tables(0).Rows.Count() - 1
+                ' A row with an empty or badly typed column is skipped, and the later rows still load.
+                Try
                 ClassEventLogEntry = New ClassEventLogEntry
                 ClassEventLogEntry.EntryType = DataSet.Tables(0).Rows(intCount).Item("EntryType")
                 ClassEventLogEntry.DateTime = DataSet.Tables(0).Rows(intCount).Item("DateTime")
@@ -533,6 +535,8 @@ Public Class UserControlEventLogViewer
                     glColEventLog.Add(ClassEventLogEntry, intCounter)
                 End Try
 
+                Catch
+                End Try
             Next
             DataSet.Dispose()
         Catch
