@@ -200,7 +200,8 @@ Public Class PlugInTests
         Dim strThemesBefore As String = File.ReadAllText(strThemes)
         Dim strSettings As String = ManagerRun.StartupFile("pcGuardIT.Properties.xml")
         Dim strLogFolder As String = NewTempFolder()
-        For Each strLog As String In {"OptLogA", "OptLogB", "OptLogC"}
+        Dim astrOwnLogs() As String = {"OptLogA", "OptLogB", "OptLogC"}
+        For Each strLog As String In astrOwnLogs
             Run("pgEvent.exe", strLogFolder, "/L=" & strLog, "/S=" & strLog & "Source", "/M=one")
         Next
         Try
@@ -278,7 +279,7 @@ Public Class PlugInTests
             File.WriteAllText(strThemes, strThemesBefore)
             File.Delete(strSettings)
             File.Delete(ManagerRun.StartupFile("Temp/pcGuardIT.EntConfigurationChanged.tmp"))
-            For Each strLog As String In {"OptLogA", "OptLogB", "OptLogC"}
+            For Each strLog As String In astrOwnLogs
                 File.Delete(ManagerRun.StartupFile("pcGuardIT.EventLogConfiguration." & strLog & ".xml"))
             Next
             Directory.Delete(strLogFolder, True)
