@@ -224,7 +224,7 @@
         Me.ImageButtonCancel.Enabled = CType(resources.GetObject("ImageButtonCancel.Enabled"), Boolean)
         Me.ImageButtonCancel.Font = CType(resources.GetObject("ImageButtonCancel.Font"), System.Drawing.Font)
         Me.ImageButtonCancel.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.ImageButtonCancel.GraphicsMode = gallelin.UserControlLibrary.ImageButton.Mode.Enhanced
+        Me.ImageButtonCancel.GraphicsMode = gallelin.UserControlLibrary.ImageButton.Mode.User
         Me.ImageButtonCancel.ImageAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.ImageButtonCancel.ImageHover = Nothing
         Me.ImageButtonCancel.ImageNormal = Nothing
@@ -253,7 +253,7 @@
         Me.ImageButtonSave.Enabled = CType(resources.GetObject("ImageButtonSave.Enabled"), Boolean)
         Me.ImageButtonSave.Font = CType(resources.GetObject("ImageButtonSave.Font"), System.Drawing.Font)
         Me.ImageButtonSave.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.ImageButtonSave.GraphicsMode = gallelin.UserControlLibrary.ImageButton.Mode.Enhanced
+        Me.ImageButtonSave.GraphicsMode = gallelin.UserControlLibrary.ImageButton.Mode.User
         Me.ImageButtonSave.ImageAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.ImageButtonSave.ImageHover = Nothing
         Me.ImageButtonSave.ImageNormal = Nothing

@@ -356,7 +356,7 @@ Partial Public Class FormMain
             Me.ImageButtonInfo.ForeColor = clsCurrentGuiTheme.ButtonTemplate.ForeColor
             Me.ImageButtonInfo.GraphicsMode = gallelin.UserControlLibrary.ImageButton.Mode.user
         Else
-            Me.ImageButtonInfo.GraphicsMode = gallelin.UserControlLibrary.ImageButton.Mode.standard
+            Me.ImageButtonInfo.GraphicsMode = gallelin.UserControlLibrary.ImageButton.Mode.System
         End If
 
         Me.PictureBoxZaltadexLogo.Image = clsCurrentGuiTheme.BitmapSunsetLogo

@@ -100,7 +100,7 @@ Partial Public Class UserControlClientOptions
         Me.LabelOptionsSave.Dock = CType(resources.GetObject("LabelOptionsSave.Dock"), System.Windows.Forms.DockStyle)
         Me.LabelOptionsSave.Enabled = CType(resources.GetObject("LabelOptionsSave.Enabled"), Boolean)
         Me.LabelOptionsSave.Font = CType(resources.GetObject("LabelOptionsSave.Font"), System.Drawing.Font)
-        Me.LabelOptionsSave.GraphicsMode = gallelin.UserControlLibrary.ImageButton.Mode.Textured
+        Me.LabelOptionsSave.GraphicsMode = gallelin.UserControlLibrary.ImageButton.Mode.User
         Me.LabelOptionsSave.ImageAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.LabelOptionsSave.ImageHover = Nothing
         Me.LabelOptionsSave.ImageNormal = Nothing

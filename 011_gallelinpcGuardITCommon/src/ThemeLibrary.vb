@@ -119,7 +119,7 @@ Public Class ClassThemeLibrary
                 clsGuiTheme.ButtonTemplate.ImageNormal = LoadImageFromDisk(Path.GetDirectoryName(strGuiFileName) & System.IO.Path.AltDirectorySeparatorChar & drRow.Item("Button.ImageNormal").ToString)
                 clsGuiTheme.ButtonTemplate.ImageHover = LoadImageFromDisk(Path.GetDirectoryName(strGuiFileName) & System.IO.Path.AltDirectorySeparatorChar & drRow.Item("Button.ImageHover").ToString)
                 clsGuiTheme.ButtonTemplate.ImagePressed = LoadImageFromDisk(Path.GetDirectoryName(strGuiFileName) & System.IO.Path.AltDirectorySeparatorChar & drRow.Item("Button.ImagePressed").ToString)
-                clsGuiTheme.ButtonTemplate.GraphicsMode = ImageButton.Mode.UserDefined
+                clsGuiTheme.ButtonTemplate.GraphicsMode = ImageButton.Mode.User
                 clsGuiTheme.ButtonTemplate.Size = ConvertStringToSize(drRow.Item("Button.Size").ToString)
                 clsGuiTheme.ButtonTemplate.ForeColor = ConvertStringToColor(drRow.Item("Button.ForeColor").ToString)
                 clsGuiTheme.BlendStyle = drRow.Item("BlendStyle").ToString

@@ -91,7 +91,7 @@ Partial Class UserControlContainerInfo
         Me.LabelRefreshLicense.Dock = CType(resources.GetObject("LabelRefreshLicense.Dock"), System.Windows.Forms.DockStyle)
         Me.LabelRefreshLicense.Enabled = CType(resources.GetObject("LabelRefreshLicense.Enabled"), Boolean)
         Me.LabelRefreshLicense.Font = CType(resources.GetObject("LabelRefreshLicense.Font"), System.Drawing.Font)
-        Me.LabelRefreshLicense.GraphicsMode = gallelin.UserControlLibrary.ImageButton.Mode.GDI
+        Me.LabelRefreshLicense.GraphicsMode = gallelin.UserControlLibrary.ImageButton.Mode.System
         Me.LabelRefreshLicense.ImageAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.LabelRefreshLicense.ImageHover = Nothing
         Me.LabelRefreshLicense.ImageNormal = Nothing

@@ -145,7 +145,7 @@ Partial Class UserControlDriveChecker
         Me.LabelDrivesSave.Dock = CType(resources.GetObject("LabelDrivesSave.Dock"), System.Windows.Forms.DockStyle)
         Me.LabelDrivesSave.Enabled = CType(resources.GetObject("LabelDrivesSave.Enabled"), Boolean)
         Me.LabelDrivesSave.Font = CType(resources.GetObject("LabelDrivesSave.Font"), System.Drawing.Font)
-        Me.LabelDrivesSave.GraphicsMode = gallelin.UserControlLibrary.ImageButton.Mode.Standard
+        Me.LabelDrivesSave.GraphicsMode = gallelin.UserControlLibrary.ImageButton.Mode.System
         Me.LabelDrivesSave.ImageAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.LabelDrivesSave.ImageHover = Nothing
         Me.LabelDrivesSave.ImageNormal = Nothing
@@ -173,7 +173,7 @@ Partial Class UserControlDriveChecker
         Me.LabelDrivesRefresh.Dock = CType(resources.GetObject("LabelDrivesRefresh.Dock"), System.Windows.Forms.DockStyle)
         Me.LabelDrivesRefresh.Enabled = CType(resources.GetObject("LabelDrivesRefresh.Enabled"), Boolean)
         Me.LabelDrivesRefresh.Font = CType(resources.GetObject("LabelDrivesRefresh.Font"), System.Drawing.Font)
-        Me.LabelDrivesRefresh.GraphicsMode = gallelin.UserControlLibrary.ImageButton.Mode.Standard
+        Me.LabelDrivesRefresh.GraphicsMode = gallelin.UserControlLibrary.ImageButton.Mode.System
         Me.LabelDrivesRefresh.ImageAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.LabelDrivesRefresh.ImageHover = Nothing
         Me.LabelDrivesRefresh.ImageNormal = Nothing

@@ -138,7 +138,7 @@ Partial Class UserControlEventLogViewer
         Me.LabelEventSave.Dock = CType(resources.GetObject("LabelEventSave.Dock"), System.Windows.Forms.DockStyle)
         Me.LabelEventSave.Enabled = CType(resources.GetObject("LabelEventSave.Enabled"), Boolean)
         Me.LabelEventSave.Font = CType(resources.GetObject("LabelEventSave.Font"), System.Drawing.Font)
-        Me.LabelEventSave.GraphicsMode = gallelin.UserControlLibrary.ImageButton.Mode.Graphic
+        Me.LabelEventSave.GraphicsMode = gallelin.UserControlLibrary.ImageButton.Mode.User
         Me.LabelEventSave.ImageAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.LabelEventSave.ImageHover = Nothing
         Me.LabelEventSave.ImageNormal = Nothing
@@ -166,7 +166,7 @@ Partial Class UserControlEventLogViewer
         Me.LabelEventRefresh.Dock = CType(resources.GetObject("LabelEventRefresh.Dock"), System.Windows.Forms.DockStyle)
         Me.LabelEventRefresh.Enabled = CType(resources.GetObject("LabelEventRefresh.Enabled"), Boolean)
         Me.LabelEventRefresh.Font = CType(resources.GetObject("LabelEventRefresh.Font"), System.Drawing.Font)
-        Me.LabelEventRefresh.GraphicsMode = gallelin.UserControlLibrary.ImageButton.Mode.Graphic
+        Me.LabelEventRefresh.GraphicsMode = gallelin.UserControlLibrary.ImageButton.Mode.User
         Me.LabelEventRefresh.ImageAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.LabelEventRefresh.ImageHover = Nothing
         Me.LabelEventRefresh.ImageNormal = Nothing

@@ -151,7 +151,7 @@ Partial Class UserControlFileChecker
         Me.LabelDeleteEntry.Dock = CType(resources.GetObject("LabelDeleteEntry.Dock"), System.Windows.Forms.DockStyle)
         Me.LabelDeleteEntry.Enabled = CType(resources.GetObject("LabelDeleteEntry.Enabled"), Boolean)
         Me.LabelDeleteEntry.Font = CType(resources.GetObject("LabelDeleteEntry.Font"), System.Drawing.Font)
-        Me.LabelDeleteEntry.GraphicsMode = gallelin.UserControlLibrary.ImageButton.Mode.Alphablended
+        Me.LabelDeleteEntry.GraphicsMode = gallelin.UserControlLibrary.ImageButton.Mode.User
         Me.LabelDeleteEntry.ImageAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.LabelDeleteEntry.ImageHover = Nothing
         Me.LabelDeleteEntry.ImageNormal = Nothing
@@ -179,7 +179,7 @@ Partial Class UserControlFileChecker
         Me.LabelAddEntry.Dock = CType(resources.GetObject("LabelAddEntry.Dock"), System.Windows.Forms.DockStyle)
         Me.LabelAddEntry.Enabled = CType(resources.GetObject("LabelAddEntry.Enabled"), Boolean)
         Me.LabelAddEntry.Font = CType(resources.GetObject("LabelAddEntry.Font"), System.Drawing.Font)
-        Me.LabelAddEntry.GraphicsMode = gallelin.UserControlLibrary.ImageButton.Mode.Alphablended
+        Me.LabelAddEntry.GraphicsMode = gallelin.UserControlLibrary.ImageButton.Mode.User
         Me.LabelAddEntry.ImageAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.LabelAddEntry.ImageHover = Nothing
         Me.LabelAddEntry.ImageNormal = Nothing
@@ -207,7 +207,7 @@ Partial Class UserControlFileChecker
         Me.LabelFilesSave.Dock = CType(resources.GetObject("LabelFilesSave.Dock"), System.Windows.Forms.DockStyle)
         Me.LabelFilesSave.Enabled = CType(resources.GetObject("LabelFilesSave.Enabled"), Boolean)
         Me.LabelFilesSave.Font = CType(resources.GetObject("LabelFilesSave.Font"), System.Drawing.Font)
-        Me.LabelFilesSave.GraphicsMode = gallelin.UserControlLibrary.ImageButton.Mode.Alphablended
+        Me.LabelFilesSave.GraphicsMode = gallelin.UserControlLibrary.ImageButton.Mode.User
         Me.LabelFilesSave.ImageAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.LabelFilesSave.ImageHover = Nothing
         Me.LabelFilesSave.ImageNormal = Nothing
@@ -235,7 +235,7 @@ Partial Class UserControlFileChecker
         Me.LabelFilesRefresh.Dock = CType(resources.GetObject("LabelFilesRefresh.Dock"), System.Windows.Forms.DockStyle)
         Me.LabelFilesRefresh.Enabled = CType(resources.GetObject("LabelFilesRefresh.Enabled"), Boolean)
         Me.LabelFilesRefresh.Font = CType(resources.GetObject("LabelFilesRefresh.Font"), System.Drawing.Font)
-        Me.LabelFilesRefresh.GraphicsMode = gallelin.UserControlLibrary.ImageButton.Mode.Alphablended
+        Me.LabelFilesRefresh.GraphicsMode = gallelin.UserControlLibrary.ImageButton.Mode.User
         Me.LabelFilesRefresh.ImageAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.LabelFilesRefresh.ImageHover = Nothing
         Me.LabelFilesRefresh.ImageNormal = Nothing

@@ -89,14 +89,6 @@ End Property
 Public Enum Mode
     System
     User
-    ' The callers' other names: a plain button, or the image label.
-    Standard = System
-    GDI = System
-    UserDefined = User
-    Enhanced = User
-    Textured = User
-    Graphic = User
-    Alphablended = User
 End Enum
 Public Property GraphicsMode() As Mode
     Get
@@ -176,9 +168,9 @@ Private Sub ButtonLabel_Click(ByVal sender As Object, ByVal e As System.EventArg
     RaiseEvent Click(Me, e)
 End Sub
 Private Sub ImageButton_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
-    ' Keys 13 and 32 are Enter and Space. The pressed image is painted synchronously before
-    ' Click and the normal image after it, because no message loop runs in between.
-    If Asc(e.KeyChar) = 13 Or Asc(e.KeyChar) = 32 Then
+    ' The pressed image is painted synchronously before Click and the normal image after it,
+    ' because no message loop runs in between.
+    If Asc(e.KeyChar) = Keys.Enter Or Asc(e.KeyChar) = Keys.Space Then
         ButtonLabel.Image = _imgPressed
         Refresh()
         RaiseEvent Click(Me, e)
