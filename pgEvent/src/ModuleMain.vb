@@ -284,7 +284,7 @@ Module ModuleMain
         ' Function success return value
         GenerateEventLogEntry = False
         ' When Message is empty, don't make any entry in EventLog. Tbis could happen when no Message parameter was entered
-        If clsEventLogEntry.Message = "" Then
+        If _clsEventLogEntry.Message = "" Then
             DisplayVerboseInformation("Nothing was written into EventLog, because /M parameter is empty.")
             GenerateEventLogEntry = True
             Exit Function
@@ -313,7 +313,7 @@ Module ModuleMain
             ' Source is now, after succesful creation, set to Eventlog
             objEventLog.Source = _clsEventLogEntry.Source
 
-            DisplayVerboseInformation("Writing EventLogEntry to EventLog " & clsEventLogEntry.LogFileName)
+            DisplayVerboseInformation("Writing EventLogEntry to EventLog " & _clsEventLogEntry.LogFileName)
             ' Category is passed as a Short because that is the type WriteEntry takes for it.
             objEventLog.WriteEntry(_clsEventLogEntry.Message, _clsEventLogEntry.EntryType, _clsEventLogEntry.EventID, _clsEventLogEntry.Category)
 
