@@ -101,7 +101,6 @@
             ' The name has no .exe extension. With no match the array is empty and nothing is
             ' killed. If one Kill throws, the rest of that list is skipped.
             Dim _objProcessCollection As Process() = System.Diagnostics.Process.GetProcessesByName("pcGuardITEnterpriseManager")
-            Process.GetProcessesByName("pcGuardITEnterpriseManager")
             For Each _objProcess In _objProcessCollection
                 _objFormSetupStatus.AddStatusText("Try to terminate pcGuardIT Enterprise Manager process.")
                 _objFormSetupStatus.ProgressValue += 1
@@ -115,7 +114,6 @@
         Try
 
             Dim _objProcessCollection As Process() = System.Diagnostics.Process.GetProcessesByName("pcGuardITSystemTray")
-            Process.GetProcessesByName("pcGuardITSystemTray")
             For Each _objProcess In _objProcessCollection
                 _objFormSetupStatus.AddStatusText("Try to terminate pcGuardIT System Tray process.")
                 _objFormSetupStatus.ProgressValue += 1

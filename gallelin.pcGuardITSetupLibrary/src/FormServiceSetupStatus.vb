@@ -8,41 +8,41 @@ Partial Public Class FormServiceSetupStatus
 
     End Sub
 
-    Dim _intPorgressMax As Integer = 10
-    Dim _intPorgressMin As Integer = 0
-    Dim _intPorgressValue As Integer = 0
+    Dim _intProgressMax As Integer = 10
+    Dim _intProgressMin As Integer = 0
+    Dim _intProgressValue As Integer = 0
 
     ''' <summary>
     ''' Each setter also pushes the value to the progress bar right away.
     ''' </summary>
     Public Property ProgressMax() As Integer
         Get
-            Return Me._intPorgressMax
+            Return Me._intProgressMax
         End Get
         Set(ByVal Value As Integer)
-            Me._intPorgressMax = Value
-            Me.ProgressBarSetupStatus.Maximum = Me._intPorgressMax
+            Me._intProgressMax = Value
+            Me.ProgressBarSetupStatus.Maximum = Me._intProgressMax
         End Set
     End Property
     Public Property ProgressMin() As Integer
         Get
-            Return Me._intPorgressMin
+            Return Me._intProgressMin
         End Get
         Set(ByVal Value As Integer)
-            Me._intPorgressMin = Value
-            Me.ProgressBarSetupStatus.Minimum = Me._intPorgressMin
+            Me._intProgressMin = Value
+            Me.ProgressBarSetupStatus.Minimum = Me._intProgressMin
         End Set
     End Property
     Public Property ProgressValue() As Integer
         Get
-            Return Me._intPorgressValue
+            Return Me._intProgressValue
         End Get
         Set(ByVal Value As Integer)
-            Me._intPorgressValue = Value
-            Me.ProgressBarSetupStatus.Maximum = Me._intPorgressMax
-            Me.ProgressBarSetupStatus.Minimum = Me._intPorgressMin
+            Me._intProgressValue = Value
+            Me.ProgressBarSetupStatus.Maximum = Me._intProgressMax
+            Me.ProgressBarSetupStatus.Minimum = Me._intProgressMin
             ' More steps than planned (several processes ended) keep the bar full.
-            Me.ProgressBarSetupStatus.Value = Math.Min(Me._intPorgressValue, Me._intPorgressMax)
+            Me.ProgressBarSetupStatus.Value = Math.Min(Me._intProgressValue, Me._intProgressMax)
             Me.Refresh()
         End Set
     End Property
