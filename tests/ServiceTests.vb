@@ -6,7 +6,7 @@ Imports System.Threading
 Imports gallelin.pcGuardITCommon
 Imports Xunit
 
-''' <summary>The jobs of the pcGuardIT service (006), each through the running service.</summary>
+''' <summary>The jobs of the pcGuardIT service, each through the running service.</summary>
 Public Class ServiceTests
 
     ''' <summary>Writes the filter file of one log as the Event Log Viewer saves it.</summary>

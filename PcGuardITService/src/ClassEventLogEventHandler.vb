@@ -63,7 +63,7 @@ Public Class ClassEventLogEventHandler
 
 
 
-    Public Sub CreatEventLogHandler(ByVal _strEventLog As String)
+    Public Sub CreateEventLogHandler(ByVal _strEventLog As String)
 
         myNewLog = New EventLog
         _strMyLogFileName = _strEventLog
@@ -99,8 +99,8 @@ Public Class ClassEventLogEventHandler
     Private Sub EventLogHandler(ByVal source As Object, ByVal e As EntryWrittenEventArgs)
         Dim bCheckedValue As Boolean = True
         Dim bUrgent As Boolean = False
-        Dim clsEventLogEntry As New gallelin.pcGuardITCommon.ClassEventLogEntry
-        Dim clsFilterEventLog As New gallelin.pcGuardITCommon.ClassEventLogEntry
+        Dim clsEventLogEntry As gallelin.pcGuardITCommon.ClassEventLogEntry
+        Dim clsFilterEventLog As gallelin.pcGuardITCommon.ClassEventLogEntry
         Dim strEventLogIndex As String = ""
 
 
@@ -159,9 +159,8 @@ Public Class ClassEventLogEventHandler
 
         Try
             Dim dsData As New DataSet
-            Dim arCol As New ArrayList
             Dim rowData As DataRow
-            Dim clsEventLogEntry As New gallelin.pcGuardITCommon.ClassEventLogEntry
+            Dim clsEventLogEntry As gallelin.pcGuardITCommon.ClassEventLogEntry
             dsData.ReadXmlSchema(Application.StartupPath & "\pcGuardIT.EventLogConfiguration.xsd")
             For Each clsEventLogEntry In glColEventLog
                 rowData = dsData.Tables(0).NewRow
@@ -195,7 +194,6 @@ Public Class ClassEventLogEventHandler
 
     Public Sub LoadEventLogEntries(ByVal _strEventLog As String, ByVal _bLoadFilter As Boolean)
         Dim ds As New DataSet
-        Dim arColumns As ArrayList
         Dim clsEventLogEntry As gallelin.pcGuardITCommon.ClassEventLogEntry
         Dim i As Integer = 0
         Dim strEventLogEntry As String = ""
@@ -259,7 +257,6 @@ Public Class ClassEventLogEventHandler
         End Try
 
         ds.Dispose()
-        arColumns = Nothing
 
     End Sub
 

@@ -64,8 +64,7 @@ Public Class ClassPcGuardITServiceCommon
             ' add the picture 
             Try
 
-                Dim images As Object
-                images = New ArrayList
+                Dim images As New ArrayList
 
                 ' Both images go into one list and are set on the message after each add, so a
                 ' missing second chart still leaves the CPU chart attached; any failure here is
@@ -81,7 +80,7 @@ Public Class ClassPcGuardITServiceCommon
 
 
             ' The urgent flag sets High priority and the urgent subject here, and the urgent
-            ' header in BuildHtmlBodys. Subject example: "<LogFrom> PC01 <Generated> " followed by
+            ' header in BuildHtmlBody. Subject example: "<LogFrom> PC01 <Generated> " followed by
             ' the current time.
             If Not bUrgentFlag Then
                 smtpMessage.Priority = Message.MailPriority.Normal
@@ -93,7 +92,7 @@ Public Class ClassPcGuardITServiceCommon
 
             ' The body uses this instance's handler collection, so every log to report must be in
             ' collClassEventLogEventHandler before sending.
-            smtpMessage.Body = BuildHtmlBodys(objWMI, collClassEventLogEventHandler, bUrgentFlag)
+            smtpMessage.Body = BuildHtmlBody(objWMI, collClassEventLogEventHandler, bUrgentFlag)
 
             Dim clsSmtp As Smtp
             clsSmtp = New Smtp
@@ -127,22 +126,16 @@ Public Class ClassPcGuardITServiceCommon
     ''' and event log sections put the exception text into the body, while the drive and file
     ''' sections drop theirs.
     ''' </summary>
-    Public Function BuildHtmlBodys(ByRef objWMI As ClassWMI, ByRef collClassEventLogEventHandler As Collection, Optional ByVal bUrgentFlag As Boolean = False) As String
+    Public Function BuildHtmlBody(ByRef objWMI As ClassWMI, ByRef collClassEventLogEventHandler As Collection, Optional ByVal bUrgentFlag As Boolean = False) As String
 
         Dim strHtmlBody As String = ""
-        Dim strFontStart As Object = " <FONT face=""Arial"" color=""#000000"" size=""2""> "
-        Dim strFontEnd As Object = " </FONT> "
-
-        Dim colClassDriveEntry As New Collection
-        Dim clsDriveEntry As New ClassDrivesEntry
+        Dim colClassDriveEntry As Collection
 
         Dim colClassFileEntry As New Collection
-        Dim clsFileEntry As New ClassFilesEntry
 
         Dim enuLineColor As enuHtmlLineColor = Nothing
 
         Dim clsEventHandler As ClassEventLogEventHandler
-        clsEventHandler = New ClassEventLogEventHandler
 
         Try
             strHtmlBody = strHtmlBody & GenerateHtmlLine("pcGuardIT Daily Log", enuHtmlLineType.BodyStart, "", enuHtmlLineColor.White)

@@ -181,7 +181,7 @@ Public Class PcGuardIT
         ' collClassEventLogEventHandler is created once the settings have loaded, so it is
         ' skipped while the configuration is still missing, but saved after a failed reload.
         If collClassEventLogEventHandler IsNot Nothing Then
-            Dim objClassEventLogEventHandler As New ClassEventLogEventHandler
+            Dim objClassEventLogEventHandler As ClassEventLogEventHandler
             For Each objClassEventLogEventHandler In collClassEventLogEventHandler
                 If collClassEventLogEventHandler(objClassEventLogEventHandler.LogFileName).SaveEventLogEntries = False Then
                     _clsWriteToEventLog.WriteMessageToEventLog(gallelin.pcGuardITCommon.ClassWriteToEventLog.enuEventLogMessages.GeneralError, _strAppNameforEventLog, "Error during save of collected Events for " & objClassEventLogEventHandler.LogFileName & " EventLog", EventLogEntryType.Error)
@@ -209,7 +209,7 @@ Public Class PcGuardIT
 
             ' The counters must exist before TimerPerformanceCounter is enabled, because
             ' SetCpuValue and SetRamValue read them.
-            InitializePerfomanceCounters()
+            InitializePerformanceCounters()
             TimerPerformanceCounter.Enabled = True
             TimerPerformanceCounter.Start()
         Else
@@ -355,7 +355,7 @@ Public Class PcGuardIT
             ' Collected events are reset only after a successful send. After a failed send
             ' they remain for the next report.
             If _clsCommon.SendMailToRecipient(objWMI, bUrgentFlag) Then
-                Dim oe As New ClassEventLogEventHandler
+                Dim oe As ClassEventLogEventHandler
                 With collClassEventLogEventHandler
                     For Each oe In collClassEventLogEventHandler
                         collClassEventLogEventHandler.Item(oe.LogFileName).ResetEventLogCollection()
@@ -395,19 +395,19 @@ Public Class PcGuardIT
         End Try
     End Function
 
-    Private Function GenarateNetworEntry() As Boolean
-        Dim col As New Collection
+    Private Function GenerateNetworkEntry() As Boolean
+        Dim col As Collection
         Dim clntNetEntry As gallelin.pcGuardITCommon.ClassNetworkInfo
-        GenarateNetworEntry = False
+        GenerateNetworkEntry = False
 
         col = gallelin.pcGuardITCommon.ClassNetwork.GetNetworkInfo()
         For Each clntNetEntry In col
             Try
                 ' The result reflects only the last entry sent. With no network entries the
                 ' function returns False.
-                GenarateNetworEntry = gallelin.pcGuardITCommon.ClassRemotingClient.SendNetworkInfoToRemotingServer(_clsProperties.EnterpriseServerIp, _clsProperties.EnterpriseServerPort, clntNetEntry)
+                GenerateNetworkEntry = gallelin.pcGuardITCommon.ClassRemotingClient.SendNetworkInfoToRemotingServer(_clsProperties.EnterpriseServerIp, _clsProperties.EnterpriseServerPort, clntNetEntry)
             Catch ex As Exception
-                GenarateNetworEntry = False
+                GenerateNetworkEntry = False
             End Try
         Next
         col = Nothing
@@ -444,7 +444,7 @@ Public Class PcGuardIT
             objClassEventLogEventHandler = New ClassEventLogEventHandler
 
             Try
-                Dim objEvHdl As New ClassEventLogEventHandler
+                Dim objEvHdl As ClassEventLogEventHandler
                 ' Collection.Item throws for an unknown key. The catch below is therefore the
                 ' path that adds a log that is not yet tracked.
                 objEvHdl = collClassEventLogEventHandler.Item(l.Log.ToString)
@@ -462,7 +462,7 @@ Public Class PcGuardIT
                 objClassEventLogEventHandler.pcGuardITProperties = _clsProperties
                 ' The handler is keyed by the log name. ShutDownService and GenerateMail look
                 ' it up by LogFileName, so the two must stay equal.
-                objClassEventLogEventHandler.CreatEventLogHandler(l.Log.ToString)
+                objClassEventLogEventHandler.CreateEventLogHandler(l.Log.ToString)
                 Try
                     collClassEventLogEventHandler.Add(objClassEventLogEventHandler, l.Log.ToString)
                     collClassEventLogEventHandler.Item(objClassEventLogEventHandler.LogFileName).pcGuardITProperties = _clsProperties
@@ -483,7 +483,7 @@ Public Class PcGuardIT
             GenerateClientEntry(_objWMI)
             _objWMI = Nothing
 
-            GenarateNetworEntry()
+            GenerateNetworkEntry()
         End If
 
     End Sub
@@ -526,7 +526,7 @@ Public Class PcGuardIT
 #End Region
 
 #Region "Graph and Performance Counter"
-    Private Sub InitializePerfomanceCounters()
+    Private Sub InitializePerformanceCounters()
         Me.perfCounterCpu = New PerformanceCounter
         ' "_Total" sums all processors into one percentage.
         With Me.perfCounterCpu
@@ -595,11 +595,9 @@ Public Class PcGuardIT
         Dim height As Int32 = 102
         Dim intT, iY As Int32
         Dim FontTicker As Font
-        Dim FontHour As Font
         Dim bmp As New Bitmap(width, height)
         Dim g As Graphics = Graphics.FromImage(bmp)
-        FontTicker = New Font("Vadena", 8)
-        FontHour = New Font("Vadena", 8, FontStyle.Bold)
+        FontTicker = New Font("Verdana", 8)
 
         Dim BrushBlue As New SolidBrush(Color.Blue)
         Dim BrushPink As New SolidBrush(Color.Pink)
@@ -649,7 +647,7 @@ Public Class PcGuardIT
 
         bmp.Save((Application.StartupPath & "\Temp\CpuRaster.gif").Replace("\", "/"), System.Drawing.Imaging.ImageFormat.Gif)
         bmp.Dispose()
-        g.Dispose() : FontTicker.Dispose() : FontHour.Dispose()
+        g.Dispose() : FontTicker.Dispose()
         BrushBlue.Dispose() : BrushPink.Dispose() : BrushWhite.Dispose() : BrushGray.Dispose()
         _penLineBlue.Dispose() : _penLinePink.Dispose() : _penLineGray.Dispose()
     End Sub
@@ -659,11 +657,9 @@ Public Class PcGuardIT
         Dim height As Int32 = 102
         Dim intT, iY As Int32
         Dim FontTicker As Font
-        Dim FontHour As Font
         Dim bmp As New Bitmap(width, height)
         Dim g As Graphics = Graphics.FromImage(bmp)
-        FontTicker = New Font("Vadena", 8)
-        FontHour = New Font("Vadena", 8, FontStyle.Bold)
+        FontTicker = New Font("Verdana", 8)
 
         Dim BrushBlue As New SolidBrush(Color.Blue)
         Dim BrushPink As New SolidBrush(Color.Pink)
@@ -705,7 +701,7 @@ Public Class PcGuardIT
 
         bmp.Save((Application.StartupPath & "\Temp\MemRaster.gif").Replace("\", "/"), System.Drawing.Imaging.ImageFormat.Gif)
         bmp.Dispose()
-        g.Dispose() : FontTicker.Dispose() : FontHour.Dispose()
+        g.Dispose() : FontTicker.Dispose()
         BrushBlue.Dispose() : BrushPink.Dispose() : BrushWhite.Dispose() : BrushGray.Dispose()
         _penLineBlue.Dispose() : _penLinePink.Dispose() : _penLineGray.Dispose()
 
@@ -759,9 +755,6 @@ Public Class PcGuardIT
             Dim sw As StreamWriter
             Dim sBuf As String
             Dim _intT As Int32
-
-            sBuf = ""
-            _intT = 0
 
             sw = New StreamWriter(Application.StartupPath & "\Temp\pcGuardIT.PerfData.Cpu.dat", False)
             sBuf = ""
@@ -833,9 +826,6 @@ Public Class PcGuardIT
             Dim sw As StreamWriter
             Dim sBuf As String
             Dim _intT As Int32
-
-            sBuf = ""
-            _intT = 0
 
             sw = New StreamWriter(Application.StartupPath & "\Temp\pcGuardIT.PerfData.Mem.dat", False)
             sBuf = ""

@@ -54,8 +54,8 @@ Module ModuleCommon
     ''' declared before it. Changing the font, colour or size fields later does not alter this
     ''' prefix.
     ''' </summary>
-    Friend _sFormatNormalStart = " <FONT face=""" + _strBodyFont + """ color=""" + _strTextColor + """ size=""" + _strTextSize + """> "
-    Friend _sFormatNormalEnd = " </FONT> "
+    Friend _sFormatNormalStart As String = " <FONT face=""" + _strBodyFont + """ color=""" + _strTextColor + """ size=""" + _strTextSize + """> "
+    Friend _sFormatNormalEnd As String = " </FONT> "
 
 
     ''' <summary>
@@ -133,28 +133,18 @@ Module ModuleCommon
                 End If
 
                 strLine &= "<TR>" & vbCrLf
-                ' The casts through Object only change the static type; the text produced is the
-                ' same plain concatenation.
-                strLine = CType(strLine & _
-                (CType(CType(CType(CType("<TD bgColor=""" + strBgColor + """>" & _
-                _sFormatNormalStart, _
-                Object) & _
-                _strValue, _
-                Object) & _
-                _sFormatNormalEnd, _
-                Object) & _
-                "</TD>" & vbCrLf, _
-                Object)), String)
-                strLine = CType(strLine & _
-                  (CType(CType(CType(CType("<TD bgColor=""" + strBgColor + """>" & _
-                  _sFormatNormalStart, _
-                  Object) & _
-                  _strValue2, _
-                  Object) & _
-                  _sFormatNormalEnd, _
-                  Object) & _
-                  " </TD>" & vbCrLf, _
-                  Object)), String)
+                strLine = strLine & _
+                "<TD bgColor=""" + strBgColor + """>" & _
+                _sFormatNormalStart & _
+                _strValue & _
+                _sFormatNormalEnd & _
+                "</TD>" & vbCrLf
+                strLine = strLine & _
+                  "<TD bgColor=""" + strBgColor + """>" & _
+                  _sFormatNormalStart & _
+                  _strValue2 & _
+                  _sFormatNormalEnd & _
+                  " </TD>" & vbCrLf
 
                 strLine &= "</TR>" & vbCrLf
 
@@ -172,7 +162,7 @@ Module ModuleCommon
             Case enuHtmlLineType.Footer
                 strLine &= "<FONT face=""" + _strBodyFont + """ color=""" + _strTextColor + """ size=""1""> "
                 strLine &= "<P align=""center"">" & _strValue & "</P>"
-                strLine = CType(strLine & _sFormatNormalEnd, String)
+                strLine = strLine & _sFormatNormalEnd
 
             ' Leaves the cell and row open. The caller writes the content and then SpanLineEnd to
             ' close both.
@@ -188,12 +178,12 @@ Module ModuleCommon
             ' surrounding TableStart.
             Case enuHtmlLineType.CenteredLine
                 strLine = "<TABLE cellSpacing=""0"" cellPadding=""1"" width=""100%"" border=""0"">" & vbCrLf
-                strLine = CType(strLine & _
-                (CType(CType(CType(CType(CType("<TD align=""center"" width=""100%"">", Object) & _
-                _sFormatNormalStart, Object) & _
-                _strValue, Object) & _
-                _sFormatNormalEnd, Object) & _
-                "</TD>" & vbCrLf, Object)), String)
+                strLine = strLine & _
+                "<TD align=""center"" width=""100%"">" & _
+                _sFormatNormalStart & _
+                _strValue & _
+                _sFormatNormalEnd & _
+                "</TD>" & vbCrLf
                 strLine &= "</TABLE>" & vbCrLf
             Case enuHtmlLineType.CenteredImage
                 strLine &= "<TR>"
@@ -255,110 +245,55 @@ Module ModuleCommon
                     strPicture &= "EventLogSecuError." + _strPictureType + """>"
             End Select
 
-            ' Values that are not strings, such as DateTime and EventID, are turned into text by
-            ' the & operator; the casts do not alter the result. The texts that any program writes
-            ' into a log are HTML-encoded, so they show as text in the report.
-            strTable = CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType( _
-              CType(CType(CType(CType(CType(CType(CType( _
-              CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType(CType( _
-              strTable & _
+            ' The texts that any program writes into a log are HTML-encoded, so they show as text
+            ' in the report.
+            strTable = strTable & _
               "<TR>" & vbCrLf & _
-              "<TD width=""1%"" bgColor=""" + strColor + """>" + strPicture, _
-              String) & _
+              "<TD width=""1%"" bgColor=""" + strColor + """>" + strPicture & _
               "</TD>" & vbCrLf & _
-              "<TD width=""5%"" bgColor=""", _
-              String) & _
-              strColor, _
-              String) & _
-              """>", _
-              String) & _
-              _sFormatNormalStart, _
-              Object) & _
-              Entry.EntryType, _
-              Object) & _
-              _sFormatNormalEnd, _
-              Object) & _
+              "<TD width=""5%"" bgColor=""" & strColor & _
+              """>" & _
+              _sFormatNormalStart & _
+              Entry.EntryType & _
+              _sFormatNormalEnd & _
               "</TD>" & vbCrLf & _
-              "<TD width=""10%"" bgColor=""", _
-              Object) & _
-              strColor, _
-              Object) & _
-              """>", _
-              Object) & _
-              _sFormatNormalStart, _
-              Object) & _
-              Entry.DateTime, _
-              Object) & _
-              _sFormatNormalEnd, _
-              Object) & _
+              "<TD width=""10%"" bgColor=""" & strColor & _
+              """>" & _
+              _sFormatNormalStart & _
+              Entry.DateTime & _
+              _sFormatNormalEnd & _
               "</TD>" & vbCrLf & _
-              "<TD width=""10%"" bgColor=""", _
-              Object) & _
-              strColor, _
-              Object) & _
-              """>", _
-              Object) & _
-              _sFormatNormalStart, _
-              Object) & _
-              HttpUtility.HtmlEncode(Entry.Source), _
-              Object) & _
-              _sFormatNormalEnd, _
-              Object) & _
+              "<TD width=""10%"" bgColor=""" & strColor & _
+              """>" & _
+              _sFormatNormalStart & _
+              HttpUtility.HtmlEncode(Entry.Source) & _
+              _sFormatNormalEnd & _
               "</TD>" & vbCrLf & _
-              "<TD width=""20%"" bgColor=""", _
-              Object) & _
-              strColor, _
-              Object) & _
-              """>", _
-              Object) & _
-              _sFormatNormalStart, _
-              Object) & _
-              HttpUtility.HtmlEncode(Entry.Message), _
-              Object) & _
-              _sFormatNormalEnd, _
-              Object) & _
+              "<TD width=""20%"" bgColor=""" & strColor & _
+              """>" & _
+              _sFormatNormalStart & _
+              HttpUtility.HtmlEncode(Entry.Message) & _
+              _sFormatNormalEnd & _
               "</TD>" & vbCrLf & _
-              "<TD width=""10%"" bgColor=""", _
-              Object) & _
-              strColor, _
-              Object) & _
-              """>", _
-              Object) & _
-              _sFormatNormalStart, _
-              Object) & _
-              HttpUtility.HtmlEncode(Entry.Category), _
-              Object) & _
-              _sFormatNormalEnd, _
-              Object) & _
+              "<TD width=""10%"" bgColor=""" & strColor & _
+              """>" & _
+              _sFormatNormalStart & _
+              HttpUtility.HtmlEncode(Entry.Category) & _
+              _sFormatNormalEnd & _
               "</TD>" & vbCrLf & _
-              "<TD width=""10%"" bgColor=""", _
-              Object) & _
-              strColor, _
-              Object) & _
-              """>", _
-              Object) & _
-              _sFormatNormalStart, _
-              Object) & _
-              Entry.EventID, _
-              Object) & _
-              _sFormatNormalEnd, _
-              Object) & _
+              "<TD width=""10%"" bgColor=""" & strColor & _
+              """>" & _
+              _sFormatNormalStart & _
+              Entry.EventID & _
+              _sFormatNormalEnd & _
               "</TD>" & vbCrLf & _
-              "<TD width=""10%"" bgColor=""", _
-              Object) & _
-              strColor, _
-              Object) & _
-              """>", _
-              Object) & _
-              _sFormatNormalStart, _
-              Object) & _
-              HttpUtility.HtmlEncode(Entry.UserName), _
-              Object) & _
-              _sFormatNormalEnd, _
-              Object) & _
+              "<TD width=""10%"" bgColor=""" & strColor & _
+              """>" & _
+              _sFormatNormalStart & _
+              HttpUtility.HtmlEncode(Entry.UserName) & _
+              _sFormatNormalEnd & _
               "</TD>" & vbCrLf & _
-              "</TR>" & vbCrLf, _
-              String)
+              "</TR>" & vbCrLf
             intCount += 1
             ' The count is raised after the row is appended, so without a licence the loop leaves
             ' after the third row. An empty collection still yields an empty TABLE element.
@@ -472,8 +407,8 @@ EndOfFiles:
                     strPicture += "FilesNotOK." + _strPictureType + """>"
                 End Try
 
-                strTable = CType(strTable & _
-                  CType("<TR>" & vbCrLf & _
+                strTable = strTable & _
+                  "<TR>" & vbCrLf & _
                   "<TD width=""1%"" bgColor=""" + strColor + """>" + strPicture + _
                   "</TD>" & vbCrLf & _
                   "<TD width=""5%"" bgColor=""" & strColor & _
@@ -506,8 +441,7 @@ EndOfFiles:
                   strAttributes & _
                   _sFormatNormalEnd & _
                   "</TD>" & vbCrLf & _
-                  "</TR>" & vbCrLf, _
-                  String), String)
+                  "</TR>" & vbCrLf
                 intCount += 1
                 If Not bLicense And intCount > 2 Then
                     GoTo EndOfFiles
@@ -529,35 +463,35 @@ EndOfFiles:
         Dim entry As gallelin.pcGuardITCommon.ClassDrivesEntry
         Dim intCount As Long
         Dim strPicture, strDriveSize, strDriveFreeSpace, strDriveTypeText As String
-        Dim strTable1 As String
-        Dim strColor2 As String
+        Dim strTable As String
+        Dim strColor As String
 
-        strTable1 = ""
+        strTable = ""
         strPicture = ""
-        strColor2 = ""
+        strColor = ""
         intCount = 0
         strDriveFreeSpace = ""
         strDriveSize = ""
         strDriveTypeText = ""
 
-        strTable1 = "<TABLE cellSpacing=""0"" cellPadding=""1"" width=""100%"" border=""0"">" & vbCrLf
-        strColor2 = ""
+        strTable = "<TABLE cellSpacing=""0"" cellPadding=""1"" width=""100%"" border=""0"">" & vbCrLf
+        strColor = ""
         For Each entry In _colDriveInfo
             If entry.Checked = True Then
                 ' Same alternation as the other tables, with a missing drive (DrivePresent False)
                 ' taking the urgent shade.
-                Select Case strColor2
+                Select Case strColor
                     Case _strColorDarker, _strColorUrgentDarker
                         If entry.DrivePresent Then
-                            strColor2 = _strColorLight
+                            strColor = _strColorLight
                         Else
-                            strColor2 = _strColorUrgentLight
+                            strColor = _strColorUrgentLight
                         End If
                     Case Else
                         If entry.DrivePresent Then
-                            strColor2 = _strColorDarker
+                            strColor = _strColorDarker
                         Else
-                            strColor2 = _strColorUrgentDarker
+                            strColor = _strColorUrgentDarker
                         End If
                 End Select
 
@@ -607,50 +541,49 @@ EndOfFiles:
                 End If
 
                 ' Eight cells per row, including an empty 1% spacer before the description.
-                strTable1 = CType(strTable1 & _
-                CType("<TR>" & vbCrLf & _
-                "<TD width=""2%"" bgColor=""" + strColor2 + """>" + strPicture + _
+                strTable = strTable & _
+                "<TR>" & vbCrLf & _
+                "<TD width=""2%"" bgColor=""" + strColor + """>" + strPicture + _
                 "</TD>" & vbCrLf & _
-                "<TD width=""3%"" bgColor=""" & strColor2 & _
+                "<TD width=""3%"" bgColor=""" & strColor & _
                 """>" & _
                 _sFormatNormalStart & _
                 entry.DriveID & _
                 _sFormatNormalEnd & _
                 "</TD>" & vbCrLf & _
-                "<TD width=""15%"" bgColor=""" & strColor2 & _
+                "<TD width=""15%"" bgColor=""" & strColor & _
                 """>" & _
                 _sFormatNormalStart & _
                 strDriveTypeText & _
                 _sFormatNormalEnd & _
                 "</TD>" & vbCrLf & _
-                "<TD width=""5%"" align=""right"" bgColor=""" & strColor2 & _
+                "<TD width=""5%"" align=""right"" bgColor=""" & strColor & _
                 """>" & _
                 _sFormatNormalStart & _
                 strDriveSize & _
                 _sFormatNormalEnd & _
                 "</TD>" & vbCrLf & _
-                "<TD width=""5%"" align=""right"" bgColor=""" & strColor2 & _
+                "<TD width=""5%"" align=""right"" bgColor=""" & strColor & _
                 """>" & _
                 _sFormatNormalStart & _
                 strDriveFreeSpace & _
                 _sFormatNormalEnd & _
                 "</TD>" & vbCrLf & _
-                "<TD width=""1%"" bgColor=""" & strColor2 & _
+                "<TD width=""1%"" bgColor=""" & strColor & _
                 """></TD>" & vbCrLf & _
-                "<TD width=""30%"" bgColor=""" & strColor2 & _
+                "<TD width=""30%"" bgColor=""" & strColor & _
                 """>" & _
                 _sFormatNormalStart & _
                 entry.DriveDescription & _
                 _sFormatNormalEnd & _
                 "</TD>" & vbCrLf & _
-                "<TD width=""30%"" bgColor=""" & strColor2 & _
+                "<TD width=""30%"" bgColor=""" & strColor & _
                 """>" & _
                 _sFormatNormalStart & _
                 entry.DriveProviderName & _
                 _sFormatNormalEnd & _
                 "</TD>" & vbCrLf & _
-                "</TR>" & vbCrLf, _
-                String), String)
+                "</TR>" & vbCrLf
                 intCount += 1
                 If Not bLicense And intCount > 2 Then
                     GoTo EndOfDrives
@@ -658,8 +591,8 @@ EndOfFiles:
             End If
         Next
 EndOfDrives:
-        strTable1 = strTable1 & "</TABLE>" & vbCrLf
-        GenerateDriveInfoTable = strTable1
+        strTable = strTable & "</TABLE>" & vbCrLf
+        GenerateDriveInfoTable = strTable
     End Function
 
 
