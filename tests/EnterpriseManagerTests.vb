@@ -4,7 +4,7 @@ Imports gallelin.UserControlLibrary
 Imports pcGuardITEnterpriseManager
 Imports Xunit
 
-''' <summary>The Enterprise Manager (007) loading its plug-ins, and the licence rules they rest on.</summary>
+''' <summary>The Enterprise Manager loading its plug-ins, and the licence rules they rest on.</summary>
 Public Class EnterpriseManagerTests
     Implements IDisposable
 

@@ -26,7 +26,7 @@ Partial Public Class FormMain
     Private CurrentPlugIn As System.Windows.Forms.UserControl
 
     Private _bIsCurrentControlSet As Boolean = False
-    Private _intControllCounter As Integer = 0
+    Private _intControlCounter As Integer = 0
 
     Private clsCurrentGuiTheme As gallelin.UserControlLibrary.ClassUserControlStyle
 
@@ -124,8 +124,6 @@ Partial Public Class FormMain
         Dim NewPlugin As Object
 
         If arrControlType(0) = "gallelin" And arrControlType(1) = "usercontrol" Then
-            NewPlugin = New gallelin.UserControlLibrary.UserControlTemplate
-
             ' If ControlName is not found, CreateInstance returns Nothing and the next member
             ' access throws into the load loop's handler.
             NewPlugin = CType(asm.CreateInstance(ControlName), gallelin.UserControlLibrary.UserControlTemplate)
@@ -183,8 +181,6 @@ Partial Public Class FormMain
             ' Controls that are not templates skip licensing and are always added to the panel.
             bControlNeedsLicense = True
             SetSplashscreenText("Module """ & ControlName & """")
-            NewPlugin = New UserControl
-
             NewPlugin = CType(asm.CreateInstance(ControlName), UserControl)
 
             strControl = ControlName
@@ -230,7 +226,7 @@ Partial Public Class FormMain
             Dim NewImageLabel As New gallelin.UserControlLibrary.ImageButton
             ' Buttons are 30 high with a 4-pixel gap, e.g. the third button (counter 2) sits at
             ' 2*34+80 = 148.
-            Dim intImageTopPosition As Integer = _intControllCounter * 34 + 80
+            Dim intImageTopPosition As Integer = _intControlCounter * 34 + 80
 
             ' The info module reuses the designer's ImageButtonInfo and does not advance the
             ' counter; licence modules get no button.
@@ -258,7 +254,7 @@ Partial Public Class FormMain
 
                 BlendPanelBg.Controls.Add(NewImageLabel)
 
-                _intControllCounter += 1
+                _intControlCounter += 1
                 AddHandler NewImageLabel.Click, AddressOf ImageLabel_Clicked
             End If
         End If
@@ -308,18 +304,18 @@ Partial Public Class FormMain
     ''' </summary>
     Public Sub SetFormMinSize(ByVal MinSize As Size)
         Dim CalculatedSize As Size
-        Dim MainFormExtendnceWidth As Integer
-        Dim MainFormExtendnceHeight As Integer
+        Dim MainFormExtensionWidth As Integer
+        Dim MainFormExtensionHeight As Integer
 
-        MainFormExtendnceWidth = Me.Width - PanelContainer.Width
-        MainFormExtendnceHeight = Me.Height - PanelContainer.Height
+        MainFormExtensionWidth = Me.Width - PanelContainer.Width
+        MainFormExtensionHeight = Me.Height - PanelContainer.Height
         CalculatedSize = Me.MinimumSize
 
-        If Me.MinimumSize.Height < MainFormExtendnceHeight + MinSize.Height Then
-            CalculatedSize.Height = MinSize.Height + MainFormExtendnceHeight + 4
+        If Me.MinimumSize.Height < MainFormExtensionHeight + MinSize.Height Then
+            CalculatedSize.Height = MinSize.Height + MainFormExtensionHeight + 4
         End If
-        If Me.MinimumSize.Width < MainFormExtendnceWidth + MinSize.Width Then
-            CalculatedSize.Width = MinSize.Width + MainFormExtendnceWidth + 4
+        If Me.MinimumSize.Width < MainFormExtensionWidth + MinSize.Width Then
+            CalculatedSize.Width = MinSize.Width + MainFormExtensionWidth + 4
         End If
 
         Me.MinimumSize = CalculatedSize
