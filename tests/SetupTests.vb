@@ -1,7 +1,7 @@
 Imports System.IO
 Imports Xunit
 
-''' <summary>The installer custom action run by the installer host, and the tray component (008).</summary>
+''' <summary>The installer custom action run by the installer host, and the tray component.</summary>
 Public Class SetupTests
 
     Private Shared Sub Host(ByVal run As ServiceRun, ByVal ParamArray astrArgs() As String)

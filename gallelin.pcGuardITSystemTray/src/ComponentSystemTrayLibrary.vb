@@ -1,8 +1,6 @@
 Imports System.ComponentModel
 Imports System.Configuration.Configuration
 Imports System.Configuration.ConfigurationSettings
-Imports gallelin.pcGuardITCommon.BackupConfig
-Imports gallelin.pcGuardITCommon.sharedVariables
 Public Class ComponentSystemTrayLibrary
     Inherits Component
 
