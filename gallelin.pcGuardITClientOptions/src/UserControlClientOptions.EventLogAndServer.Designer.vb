@@ -4,7 +4,7 @@ Partial Public Class UserControlClientOptions
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
-    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart3()
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeEventLogAndServerControls()
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(UserControlClientOptions))
         Me.CheckBoxConsiderUserName.AccessibleDescription = resources.GetString("CheckBoxConsiderUserName.AccessibleDescription")
         Me.CheckBoxConsiderUserName.AccessibleName = resources.GetString("CheckBoxConsiderUserName.AccessibleName")

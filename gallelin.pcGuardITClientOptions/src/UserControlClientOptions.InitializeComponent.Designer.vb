@@ -424,10 +424,10 @@ Partial Public Class UserControlClientOptions
         Me.CheckBoxTuesday.Enabled = CType(resources.GetObject("CheckBoxTuesday.Enabled"), Boolean)
         Me.CheckBoxTuesday.FlatStyle = CType(resources.GetObject("CheckBoxTuesday.FlatStyle"), System.Windows.Forms.FlatStyle)
         Me.CheckBoxTuesday.Font = CType(resources.GetObject("CheckBoxTuesday.Font"), System.Drawing.Font)
-        InitializeComponentPart2()
-        InitializeComponentPart3()
-        InitializeComponentPart4()
-        InitializeComponentPart5()
+        InitializeScheduleThemeAndClientControls()
+        InitializeEventLogAndServerControls()
+        InitializeMailControls()
+        InitializeKeyInfoAndSaveControls()
     End Sub
 
 End Class

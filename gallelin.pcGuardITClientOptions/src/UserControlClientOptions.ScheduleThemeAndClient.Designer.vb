@@ -4,7 +4,7 @@ Partial Public Class UserControlClientOptions
     Inherits UserControlLibrary.UserControlTemplate
 
     <System.Diagnostics.DebuggerStepThrough()> _
-   Private Sub InitializeComponentPart2()
+   Private Sub InitializeScheduleThemeAndClientControls()
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(UserControlClientOptions))
         '
         'CheckBoxTuesday

@@ -7,7 +7,7 @@ Partial Public Class UserControlClientOptions
     Inherits gallelin.UserControlLibrary.UserControlTemplate
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart5()
+    Private Sub InitializeKeyInfoAndSaveControls()
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(UserControlClientOptions))
         Me.LabelOptionsKeyDescr.AccessibleDescription = resources.GetString("LabelOptionsKeyDescr.AccessibleDescription")
         Me.LabelOptionsKeyDescr.AccessibleName = resources.GetString("LabelOptionsKeyDescr.AccessibleName")

@@ -4,7 +4,7 @@ Partial Public Class UserControlClientOptions
 	Inherits gallelin.UserControlLibrary.UserControlTemplate
 
 #Region "Windows Form Designer generated code "
-	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart4()
+	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeMailControls()
 		Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(UserControlClientOptions))
 		'
 		'TextBoxSmtpAuthUser

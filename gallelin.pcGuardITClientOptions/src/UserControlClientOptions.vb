@@ -3,7 +3,7 @@ Imports gallelin.pcGuardITCommon
 Imports gallelin.pcGuardITThemesSelector
 
 Partial Public Class UserControlClientOptions
-    Inherits UserControlLibrary.UserControlTemplate
+    Inherits gallelin.UserControlLibrary.UserControlTemplate
 
     Private Sub DefineLicenseRequirement()
         ' Product, version and module values identify which licence applies to this control.

@@ -1,3 +1,0 @@
-Partial Public Class UserControlClientOptions
-    Inherits gallelin.UserControlLibrary.UserControlTemplate
-End Class
