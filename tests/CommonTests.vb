@@ -4,7 +4,7 @@ Imports gallelin.pcGuardITCommon
 Imports gallelin.UserControlLibrary
 Imports Xunit
 
-''' <summary>The rules of the common library (011) and the control library (gallelin.UserControlLibrary) that the service and the plug-ins rest on.</summary>
+''' <summary>The rules of the common library (gallelin.pcGuardITCommon) and the control library (gallelin.UserControlLibrary) that the service and the plug-ins rest on.</summary>
 Public Class CommonTests
     Implements IDisposable
 

@@ -267,12 +267,12 @@
 
     Public Function LoadProperties() As Boolean
         LoadProperties = True
-        Dim xWriter As System.IO.FileStream = Nothing
+        Dim xReader As System.IO.FileStream = Nothing
         Try
             Dim clsTempProperties As New ClassPcGuardITProperties
-            xWriter = New System.IO.FileStream(Windows.Forms.Application.StartupPath & "\" & "pcGuardIT.Properties.xml", IO.FileMode.Open, IO.FileAccess.Read)
+            xReader = New System.IO.FileStream(Windows.Forms.Application.StartupPath & "\" & "pcGuardIT.Properties.xml", IO.FileMode.Open, IO.FileAccess.Read)
             Dim xs As New System.Xml.Serialization.XmlSerializer(clsTempProperties.GetType())
-            clsTempProperties = xs.Deserialize(xWriter)
+            clsTempProperties = xs.Deserialize(xReader)
             _strKeyUserID = clsTempProperties.KeyUserID
             _strKeyPasswd = _clsWisper.FUNC_Listen(clsTempProperties.KeyPasswd)
             _strMailTo = clsTempProperties.MailTo
@@ -303,13 +303,13 @@
             _bCommSendEmail = clsTempProperties.CommSendEmail
             _bCommRemoting = clsTempProperties.CommRemoting
             _bCommSyslog = clsTempProperties.CommSyslog
-            xWriter.Close()
+            xReader.Close()
             clsTempProperties = Nothing
         Catch ex As Exception
             LoadProperties = False
             Try
                 ' A file that could not be read is closed again.
-                xWriter.Close()
+                xReader.Close()
             Catch ex2 As Exception
             End Try
         End Try
@@ -346,10 +346,10 @@
             Me.CommSendEmail = _tmpClsProperties.CommSendEmail
             Me.CommRemoting = _tmpClsProperties.CommRemoting
             Me.CommSyslog = _tmpClsProperties.CommSyslog
-            Dim str As New System.IO.FileStream(Windows.Forms.Application.StartupPath & "\" & "pcGuardIT.Properties.xml", IO.FileMode.Create)
+            Dim xWriter As New System.IO.FileStream(Windows.Forms.Application.StartupPath & "\" & "pcGuardIT.Properties.xml", IO.FileMode.Create)
             Dim xs As New System.Xml.Serialization.XmlSerializer(Me.GetType())
-            xs.Serialize(str, Me)
-            str.Close()
+            xs.Serialize(xWriter, Me)
+            xWriter.Close()
         Catch ex As Exception
         End Try
     End Sub

@@ -42,7 +42,7 @@ Public Class ClassServerServiceRemotingLibrary : Inherits MarshalByRefObject
         Dim blnSuccess As Boolean = True
         Try
             blnSuccess = clsDataBase.CloseOdbcDatabase(connToDb)
-            CloseDataBase = CBool(blnSuccess)
+            CloseDataBase = blnSuccess
         Catch exc As Exception
             blnSuccess = False
         End Try
@@ -113,7 +113,7 @@ Public Class ClassServerServiceRemotingLibrary : Inherits MarshalByRefObject
                 connToDb = Nothing
                 cmdOdbcCommand.Dispose()
             End If
-            StoreEvent = CBool(blnSuccess)
+            StoreEvent = blnSuccess
         Catch exc As Exception
             blnSuccess = False
         End Try
@@ -204,7 +204,7 @@ Public Class ClassServerServiceRemotingLibrary : Inherits MarshalByRefObject
                     connToDb = Nothing
                 End If
             End If
-            StoreClient = CBool(blnSuccess)
+            StoreClient = blnSuccess
         Catch exc As Exception
             blnSuccess = False
         End Try
@@ -285,7 +285,7 @@ Public Class ClassServerServiceRemotingLibrary : Inherits MarshalByRefObject
                 connToDb.Dispose()
                 connToDb = Nothing
             End If
-            StoreNetworkInfo = CBool(blnSuccess)
+            StoreNetworkInfo = blnSuccess
         Catch exc As Exception
             blnSuccess = False
         End Try
@@ -303,7 +303,7 @@ Public Class ClassClientRemotingLibrary : Inherits MarshalByRefObject
     Dim clsCommon As New ClassCommon
     Public ReadOnly Property InstanceHash() As Integer
         Get
-            Return CInt(Me.GetHashCode())
+            Return Me.GetHashCode()
         End Get
     End Property
 

@@ -35,9 +35,7 @@ Public Class ClassCommon
     Public Shared Function GetFileIcon(ByVal _strFileName As String) As Icon
         Dim nRet As IntPtr
         Dim iconReturned As System.Drawing.Icon
-        Dim shfi, shfiAux As SHFILEINFO
-        shfiAux = New SHFILEINFO
-        shfi = shfiAux
+        Dim shfi As New SHFILEINFO
         ' The strings are filled to their full fixed lengths so that Marshal.SizeOf and the
         ' marshalled buffer match the declared SizeConst values.
         shfi.szDisplayName = New String(Chr(0), 260)
@@ -52,20 +50,20 @@ Public Class ClassCommon
     End Function
     '--------------------------------------------------------------------------------
     Public Shared Function ConvertValueToHumanReadable(ByVal _strValue As String) As String
-        Dim dblValue As Long = 0
+        Dim lngValue As Long = 0
         Dim nLoopCount As Integer = 0
         Dim strType As String = ""
 
         Try
 
             ' Text that CLng cannot convert throws here, so the result is "0 " with no unit.
-            dblValue = CLng(_strValue)
+            lngValue = CLng(_strValue)
             ' Values up to 1023 stay in bytes; negative numbers never enter the loop and are
             ' reported as Bytes.
-            Do Until dblValue <= CLng(1023)
+            Do Until lngValue <= 1023
                 ' CLng rounds half to even at each step, so 1536 gives 1.5, which rounds to 2 KB,
                 ' and 1048575 gives 1023.999, which rounds to 1024 and carries on to 1 MB.
-                dblValue = CLng(dblValue / CLng(1024))
+                lngValue = CLng(lngValue / 1024)
                 nLoopCount += 1
             Loop
             ' Five or more divisions match no case, so the number is returned with an empty unit.
@@ -81,11 +79,11 @@ Public Class ClassCommon
                 Case 4
                     strType = "TB"
             End Select
-        Catch loc_Exception As Exception
+        Catch ex As Exception
 
         End Try
 
-        Return CStr(dblValue) & " " & strType
+        Return CStr(lngValue) & " " & strType
     End Function
     '--------------------------------------------------------------------------------
     Public Shared Sub SaveDriveEntries(ByRef _ColDrives As Collection)
@@ -123,7 +121,6 @@ Public Class ClassCommon
         Dim DriveEntries As DataSet
         Dim DriveEntry As ClassDrivesEntry
         Dim x As Integer = 0
-        Dim strDriveID As String = ""
         DriveEntries = New DataSet
 
         Try
@@ -147,7 +144,7 @@ Public Class ClassCommon
                     ' This is a keyed lookup by DriveID. A known drive only takes the saved
                     ' Checked flag; an unknown key throws and goes to the Catch below.
                     _colDrives(DriveEntry.DriveID).checked = DriveEntry.Checked
-                Catch loc_Exception As Exception
+                Catch ex As Exception
                     If bAddNewEntriesfromConfigFile = True Then
                         Try
                             DriveEntry.DriveID = CStr(DriveEntries.Tables(0).Rows(x).Item("DriveID"))
@@ -161,7 +158,7 @@ Public Class ClassCommon
                             ' Drives known only from the file are added as not present. A
                             ' duplicate key throws and the row is skipped.
                             _colDrives.Add(DriveEntry, DriveEntry.DriveID)
-                        Catch loc_Exception2 As Exception
+                        Catch ex2 As Exception
 
                         End Try
                     End If
@@ -169,7 +166,7 @@ Public Class ClassCommon
             Next
             DriveEntries.Dispose()
 
-        Catch loc_Exception As Exception
+        Catch ex As Exception
 
         End Try
 
@@ -203,7 +200,6 @@ Public Class ClassCommon
         Dim ServiceEntries As DataSet
         Dim ServiceEntry As ClassServicesEntry
         Dim x As Integer = 0
-        Dim strDriveID As String = ""
         ServiceEntries = New DataSet
 
         Try
@@ -222,14 +218,14 @@ Public Class ClassCommon
                     ' This is a keyed lookup by ServiceName. An unknown name throws, and the entry
                     ' is added only when the flag is set.
                     _ColServices(ServiceEntry.ServiceName).checked = ServiceEntry.Checked
-                Catch loc_Exception As Exception
+                Catch ex As Exception
                     If bAddNewEntriesfromConfigFile = True Then
                         Try
                             ServiceEntry.ServiceName = CStr(ServiceEntries.Tables(0).Rows(x).Item("ServiceName"))
                             ServiceEntry.Checked = CBool(ServiceEntries.Tables(0).Rows(x).Item("Checked"))
                             ServiceEntry.ServicePresent = False
                             _ColServices.Add(ServiceEntry, ServiceEntry.ServiceName)
-                        Catch loc_Exception2 As Exception
+                        Catch ex2 As Exception
 
                         End Try
                     End If
@@ -237,7 +233,7 @@ Public Class ClassCommon
             Next
             ServiceEntries.Dispose()
 
-        Catch loc_Exception As Exception
+        Catch ex As Exception
 
         End Try
 
@@ -270,7 +266,6 @@ Public Class ClassCommon
         Dim FileEntries As DataSet
         Dim FileEntry As ClassFilesEntry
         Dim x As Integer = 0
-        Dim strFileName As String = ""
         ' The caller's collection is replaced, not merged, even when the files cannot be read.
         _colFiles = New Collection
         FileEntries = New DataSet
@@ -292,7 +287,7 @@ Public Class ClassCommon
                     ' Rows without Activity still load, keeping the default Activity of the new
                     ' entry.
                     FileEntry.Activity = CStr(FileEntries.Tables(0).Rows(x).Item("Activity"))
-                Catch loc_Exception As Exception
+                Catch ex As Exception
 
                 End Try
                 Try
@@ -305,7 +300,7 @@ Public Class ClassCommon
             Next
             FileEntries.Dispose()
 
-        Catch loc_Exception As Exception
+        Catch ex As Exception
 
         End Try
 
@@ -361,15 +356,15 @@ Public Class ClassCommon
     Public Shared Sub SUB_XPStyleControls(ByRef obj As Object, Optional ByVal Level As Integer = 0)
         ' Level is always reset to 1, so the value passed in has no effect.
         Level = 1
-        Dim obj2 As Object
+        Dim objChild As Object
         Try
 
             ' The late-bound Controls access needs Option Strict Off. An object without Controls
             ' throws and ends only that branch of the walk.
-            For Each obj2 In obj.controls
-                SUB_XPStyleControls(obj2, Level)
+            For Each objChild In obj.controls
+                SUB_XPStyleControls(objChild, Level)
             Next
-        Catch loc_Exception As Exception
+        Catch ex As Exception
 
         End Try
 

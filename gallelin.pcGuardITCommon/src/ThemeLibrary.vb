@@ -48,8 +48,6 @@ Public Class ClassThemeLibrary
                 Else
                     strThemePath = strFilenameSource
                 End If
-                clsNewTheme = New ClassUserControlStyle()
-
                 ' Preview mode reads only the name, mode and preview image, not the full image
                 ' set.
                 If bOnlyForPreview = True Then
@@ -64,7 +62,7 @@ Public Class ClassThemeLibrary
                 ' Text that is neither a Boolean nor a number makes CBool throw, which ends the
                 ' whole load.
                 If CBool(drRow.Item("Default").ToString) = True Then
-                    clsCurrentGuiTheme = CType(clsNewTheme, ClassUserControlStyle)
+                    clsCurrentGuiTheme = clsNewTheme
                     clsNewTheme.IsDefault = True
                 End If
                 ' Collection keys must be unique. A second theme with the same DisplayName throws
@@ -79,7 +77,7 @@ Public Class ClassThemeLibrary
         drRow = Nothing
         dsThemes.Dispose()
 
-        LoadGuiThemeIntoCollection = CBool(blnSuccess)
+        LoadGuiThemeIntoCollection = blnSuccess
     End Function
 
     ''' <summary>
@@ -164,7 +162,7 @@ Public Class ClassThemeLibrary
     Public Shared Sub SaveDefaultThemeIntoGuiDefFile(ByRef _colThemes As Collection, ByVal _strNewDefaultThemeName As String)
         Dim row As DataRow
         Dim dsThemes As New DataSet
-        Dim clsNewTheme As New ClassUserControlStyle
+        Dim clsNewTheme As ClassUserControlStyle
 
         dsThemes.ReadXmlSchema(Application.StartupPath & "\pcGuardIT.GuiThemes.xsd")
         For Each clsNewTheme In _colThemes
