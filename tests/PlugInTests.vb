@@ -4,7 +4,7 @@ Imports GlacialComponents.Controls
 Imports gallelin.pcGuardITCommon
 Imports Xunit
 
-''' <summary>The plug-ins (012-016 and the client options), each loaded by the Enterprise Manager as a user starts it.</summary>
+''' <summary>The plug-ins, each loaded by the Enterprise Manager as a user starts it.</summary>
 Public Class PlugInTests
     Implements IDisposable
 

@@ -12,7 +12,7 @@ Public Class UserControlContainerInfo
 #Region "Public Variables"
 
     Friend glColDrives As New Collection
-    Friend arrControlInfromation() As String
+    Friend arrControlInformation() As String
 #End Region
 
 
@@ -90,14 +90,12 @@ Public Class UserControlContainerInfo
 
     Private Sub PopulateControlInformations()
 
-        Dim strNoFilesFound As String = ""
-        Dim FileEntrys As New gallelin.pcGuardITCommon.ClassFilesEntry
-        Dim glItem As New GLItem
+        Dim glItem As GLItem
 
         ' Clearing first makes a repeat call replace the rows instead of appending to them.
         GlacialListControlInfo.Items.Clear()
 
-        For Each strSingleControlInfo As String In arrControlInfromation
+        For Each strSingleControlInfo As String In arrControlInformation
             Try
                 glItem = funcAddSingleControlInfoToGlacialList(strSingleControlInfo)
                 GlacialListControlInfo.Items.Add(glItem)
@@ -114,7 +112,7 @@ Public Class UserControlContainerInfo
     ''' first missing index throws, and the row comes back with only the subitems added so far.
     ''' </summary>
     Public Function funcAddSingleControlInfoToGlacialList(ByVal _strControlInfo As String) As GLItem
-        Dim SingelControlInfo As New GLItem
+        Dim SingleControlInfo As New GLItem
         Dim arrControlInfo() As String
 
         arrControlInfo = Split(_strControlInfo, ";")
@@ -124,19 +122,19 @@ Public Class UserControlContainerInfo
 
             SubItem2 = New GLSubItem
             SubItem2.Text = arrControlInfo(0)
-            SingelControlInfo.SubItems.Add(SubItem2)
+            SingleControlInfo.SubItems.Add(SubItem2)
 
             SubItem = New GLSubItem
             SubItem.Text = arrControlInfo(1)
-            SingelControlInfo.SubItems.Add(SubItem)
+            SingleControlInfo.SubItems.Add(SubItem)
 
             SubItem = New GLSubItem
             SubItem.Text = arrControlInfo(2)
-            SingelControlInfo.SubItems.Add(SubItem)
+            SingleControlInfo.SubItems.Add(SubItem)
 
             SubItem = New GLSubItem
             SubItem.Text = arrControlInfo(3)
-            SingelControlInfo.SubItems.Add(SubItem)
+            SingleControlInfo.SubItems.Add(SubItem)
 
             SubItem2 = New GLSubItem
             SubItem2.Text = arrControlInfo(4)
@@ -148,7 +146,7 @@ Public Class UserControlContainerInfo
                 SubItem2.ImageIndex = 0
             End If
 
-            SingelControlInfo.SubItems.Add(SubItem2)
+            SingleControlInfo.SubItems.Add(SubItem2)
 
             SubItem3 = New GLSubItem
             SubItem3.Text = arrControlInfo(5)
@@ -159,15 +157,15 @@ Public Class UserControlContainerInfo
                 SubItem3.ImageIndex = 0
             End If
 
-            SingelControlInfo.SubItems.Add(SubItem3)
+            SingleControlInfo.SubItems.Add(SubItem3)
 
             SubItem = New GLSubItem
             SubItem.Text = arrControlInfo(6)
-            SingelControlInfo.SubItems.Add(SubItem)
+            SingleControlInfo.SubItems.Add(SubItem)
         Catch ex As Exception
         End Try
 
-        Return SingelControlInfo
+        Return SingleControlInfo
     End Function
 
     <BrowsableAttribute(True), _
@@ -175,16 +173,16 @@ Public Class UserControlContainerInfo
    EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Always)> _
    Public Property ControlInformations() As String()
         Get
-            Return arrControlInfromation
+            Return arrControlInformation
         End Get
         Set(ByVal Value As String())
-            arrControlInfromation = Value
+            arrControlInformation = Value
         End Set
     End Property
 
     Private Sub LabelRefreshLicense_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelRefreshLicense.Click
-        Dim strControllName As String = ""
-        Dim swGridListIndex As Integer = -1
+        Dim strModuleID As String = ""
+        Dim intGridListIndex As Integer = -1
         Dim listSelection As System.Collections.ArrayList
 
         Try
@@ -192,24 +190,24 @@ Public Class UserControlContainerInfo
 
             If listSelection.Count > 0 Then
                 ' Only the first selected row is used.
-                swGridListIndex = listSelection(0)
+                intGridListIndex = listSelection(0)
             End If
 
-            If swGridListIndex > -1 Then
+            If intGridListIndex > -1 Then
                 ' SubItems(0) is the hidden zero-width module ID column; an empty ID means no
                 ' event is raised.
-                strControllName = GlacialListControlInfo.Items.Item(swGridListIndex).SubItems(0).Text
+                strModuleID = GlacialListControlInfo.Items.Item(intGridListIndex).SubItems(0).Text
             End If
 
             GlacialListControlInfo.Refresh()
         Catch
-            strControllName = ""
+            strModuleID = ""
         End Try
 
-        If strControllName <> "" Then
-            ' Reached only when a row was selected, so swGridListIndex is valid here. The
+        If strModuleID <> "" Then
+            ' Reached only when a row was selected, so intGridListIndex is valid here. The
             ' component name goes first, then the module ID.
-            FireRefreshLicenseEvent(GlacialListControlInfo.Items.Item(swGridListIndex).SubItems(1).Text, strControllName)
+            FireRefreshLicenseEvent(GlacialListControlInfo.Items.Item(intGridListIndex).SubItems(1).Text, strModuleID)
         End If
     End Sub
 End Class
