@@ -111,10 +111,6 @@ Public Class UserControlDriveChecker
     Public Sub PopulateDriveList(Optional ByVal bShowProgressBar As Boolean = False)
         Dim entry As ClassDrivesEntry
 
-        Dim szSize As String = ""
-
-        entry = New ClassDrivesEntry
-
         GlacialListDrives.Items.Clear()
 
         ' With no collection the list is left empty.
@@ -172,8 +168,7 @@ Public Class UserControlDriveChecker
             itemDriveDescription.Text = entry.DriveDescription
             itemDrives.SubItems.Add(itemDriveDescription)
 
-            szSize = entry.DriveSize
-            itemDriveCapacity.Text = szSize
+            itemDriveCapacity.Text = entry.DriveSize
             itemDrives.SubItems.Add(itemDriveCapacity)
 
             itemDriveFreespace.Text = entry.DriveFreeSpace
@@ -194,10 +189,6 @@ Public Class UserControlDriveChecker
     End Sub
 
     Public Sub BuildDrivesCollection(Optional ByVal bAllowDuplicate As Boolean = False, Optional ByVal bShowProgressbar As Boolean = False)
-        Dim iPerc As Integer = 0
-
-        Dim szInfo As String = ""
-
         Try
             Dim wmi As New ClassWMI(True, True, True, False)
 
