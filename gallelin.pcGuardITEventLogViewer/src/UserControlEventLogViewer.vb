@@ -163,8 +163,8 @@ Public Class UserControlEventLogViewer
         Dim EventIdSubItem As GLSubItem
         Dim UserSubItem As GLSubItem
         Dim UrgentSubItem As GLSubItem
-        Dim strCategory As String = ""
-        Dim EventLogEntry As New ClassEventLogEntry
+        Dim strSubItemText As String = ""
+        Dim EventLogEntry As ClassEventLogEntry
 
         'set the eventlog to reader
         EventLogReader.Log = strEventLogName
@@ -222,9 +222,9 @@ Public Class UserControlEventLogViewer
 
             'create thrird subitem and add to the collection
             CategorySubItem = New GLSubItem
-            strCategory = EventLogEntry.Category
-            If strCategory = "(0)" Then strCategory = "---"
-            CategorySubItem.Text = strCategory
+            strSubItemText = EventLogEntry.Category
+            If strSubItemText = "(0)" Then strSubItemText = "---"
+            CategorySubItem.Text = strSubItemText
             GlacialListItems.SubItems.Add(CategorySubItem)
 
             'create fourth subitem and add to the collection
@@ -234,11 +234,11 @@ Public Class UserControlEventLogViewer
 
             'create five subitem and add to the collection
             UserSubItem = New GLSubItem
-            strCategory = EventLogEntry.UserName
+            strSubItemText = EventLogEntry.UserName
             ' A VB string compare treats an empty user name like Nothing, so both display as
             ' "---".
-            If strCategory = Nothing Then strCategory = "---"
-            UserSubItem.Text = strCategory
+            If strSubItemText = Nothing Then strSubItemText = "---"
+            UserSubItem.Text = strSubItemText
             GlacialListItems.SubItems.Add(UserSubItem)
 
             'create six subitem and add to the collection
@@ -295,9 +295,8 @@ Public Class UserControlEventLogViewer
         ' Any failure while enumerating the log ends the merge silently and keeps what was
         ' collected so far. The progress form below is still hidden.
         Try
-            Dim stringUserName As String = ""
             Dim EventLogEntry As System.Diagnostics.EventLogEntry
-            Dim ClassEventLogEntry As New ClassEventLogEntry
+            Dim ClassEventLogEntry As ClassEventLogEntry
 
             For Each EventLogEntry In EventLogReader.Entries
 
@@ -383,8 +382,8 @@ Public Class UserControlEventLogViewer
         Dim GLItem As GLItem
         Dim DataSet As DataSet = New DataSet
         Dim DataRow As DataRow
-        Dim bFileIsNeedToBewQritten As Boolean = False
-        Dim EventLogEntry As New ClassEventLogEntry
+        Dim bFileNeedsToBeWritten As Boolean = False
+        Dim EventLogEntry As ClassEventLogEntry
 
         'load the schema
         DataSet.ReadXmlSchema(Application.StartupPath & "\pcGuardIT.EventLogConfiguration.xsd")
@@ -424,7 +423,7 @@ Public Class UserControlEventLogViewer
                     End If
 
                     'file needs to be rewritten
-                    bFileIsNeedToBewQritten = True
+                    bFileNeedsToBeWritten = True
                 End If
 
             Catch ex As Exception
@@ -460,7 +459,7 @@ Public Class UserControlEventLogViewer
         Next
 
         'save the DataSet
-        If bFileIsNeedToBewQritten = True Then
+        If bFileNeedsToBeWritten = True Then
             Try
                 ' The file name includes the log currently in EventLogReader, so each log keeps
                 ' its own configuration.
@@ -487,7 +486,7 @@ Public Class UserControlEventLogViewer
         Dim DataSet As DataSet = New DataSet
         Dim ClassEventLogEntry As ClassEventLogEntry
         Dim intCount As Integer = 0
-        Dim intCounter As String = ""
+        Dim strEventLogIndex As String = ""
         Dim bUseUserNameForEventLogFilter As Boolean = clsProperties.UserNameForEventLogFilter
 
         Try
@@ -524,15 +523,15 @@ Public Class UserControlEventLogViewer
                 End Try
 
                 'generate an eventlog index
-                intCounter = GenerateEventLogIndex(ClassEventLogEntry, bUseUserNameForEventLogFilter)
+                strEventLogIndex = GenerateEventLogIndex(ClassEventLogEntry, bUseUserNameForEventLogFilter)
 
                 Dim TestEntry As ClassEventLogEntry
                 ' When two saved rows produce the same key, the first one is kept.
                 Try
                     'check for existant entry
-                    TestEntry = glColEventLog.Item(intCounter)
+                    TestEntry = glColEventLog.Item(strEventLogIndex)
                 Catch
-                    glColEventLog.Add(ClassEventLogEntry, intCounter)
+                    glColEventLog.Add(ClassEventLogEntry, strEventLogIndex)
                 End Try
 
                 Catch
@@ -557,8 +556,7 @@ Public Class UserControlEventLogViewer
 
         Try
             Dim strEventLogDetailsMessage As String = ""
-            Dim _ClassEventLogEntry As New ClassEventLogEntry
-            Dim _GLItem As New GLItem
+            Dim _ClassEventLogEntry As ClassEventLogEntry
             Dim dblOpacity As Double = 0
             Dim intPointX As Integer
             Dim intPointY As Integer
