@@ -145,9 +145,8 @@ Public Class UserControlFileChecker
 
     Public Sub PopulateFileList(Optional ByVal bShowProgressBar As Boolean = False)
 
-        Dim strFilename As String = ""
-        Dim objFileEntry As New ClassFilesEntry
-        Dim filItem As New GLItem
+        Dim objFileEntry As ClassFilesEntry
+        Dim filItem As GLItem
 
         ' Items and icons are cleared together. Each row keeps the index of the icon added for it,
         ' so the two lists must start empty at the same time.
@@ -213,8 +212,7 @@ Public Class UserControlFileChecker
 
         'If file is correct, insert into full file collection and listbox
         If Trim(strFilename) <> "" Then
-            Dim glTmp As New GLItem
-            glTmp = funcAddSingleFileEntryToGlacialList(strFilename)
+            Dim glTmp As GLItem = funcAddSingleFileEntryToGlacialList(strFilename)
             GlacialListFiles.Items.Add(glTmp)
             GlacialListFiles.Refresh()
         End If
@@ -238,7 +236,7 @@ Public Class UserControlFileChecker
         Dim subFiledate As GLSubItem
         Dim subAttributes As GLSubItem
         Dim subCheckBox As GLSubItem
-        Dim subFileEnabledDisabled As GLSubItem
+        Dim subActivity As GLSubItem
         Dim filRawData As FileInfo
         Dim bFileExists As Boolean = False
 
@@ -308,9 +306,9 @@ Public Class UserControlFileChecker
             End If
             itmFile.SubItems.Add(subAttributes)
 
-            subFileEnabledDisabled = New GLSubItem
-            subFileEnabledDisabled.Text = pcGuardItResources.GetString(_strActivityType)
-            itmFile.SubItems.Add(subFileEnabledDisabled)
+            subActivity = New GLSubItem
+            subActivity.Text = pcGuardItResources.GetString(_strActivityType)
+            itmFile.SubItems.Add(subActivity)
 
         Catch exAddSingle As Exception
 
@@ -354,7 +352,7 @@ Public Class UserControlFileChecker
     ''' </summary>
     Private Sub GlacialListFiles_ControlAdded(ByVal sender As Object, ByVal e As System.Windows.Forms.ControlEventArgs) Handles GlacialListFiles.ControlAdded
 
-        Dim cmbActivity As System.Windows.Forms.ComboBox = New System.Windows.Forms.ComboBox
+        Dim cmbActivity As System.Windows.Forms.ComboBox
         Dim value As String
         ' The cell text is read before the items are replaced, so the current choice can be
         ' preselected.
