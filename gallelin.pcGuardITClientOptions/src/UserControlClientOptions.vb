@@ -208,7 +208,7 @@ Partial Public Class UserControlClientOptions
             ' the class holds.
             clsProperties.SaveProperties(clsProperties)
 
-            Me.UserControlThemesSelectorInOptions.SaveNewDeaultThemeFromCombobox()
+            Me.UserControlThemesSelectorInOptions.SaveNewDefaultThemeFromCombobox()
             ' Runs only after a successful validation and save.
             ClassCommon.CreateConfigChangedLogfile(True)
 

@@ -18,9 +18,9 @@
         Me.PictureBoxPreview = New System.Windows.Forms.PictureBox
         Me.LabelPreviewText = New System.Windows.Forms.Label
         Me.LabelThemeStyleMode = New System.Windows.Forms.Label
-        Me.LabelGrachpic = New System.Windows.Forms.Label
+        Me.LabelGraphic = New System.Windows.Forms.Label
         Me.LabelThemeInfo = New System.Windows.Forms.Label
-        Me.TextBoxGrachpicValue = New System.Windows.Forms.TextBox
+        Me.TextBoxGraphicValue = New System.Windows.Forms.TextBox
         Me.TextBoxThemeStyleModeValue = New System.Windows.Forms.TextBox
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
         Me.GroupBox1.SuspendLayout()
@@ -137,27 +137,27 @@
         Me.LabelThemeStyleMode.TextAlign = CType(resources.GetObject("LabelThemeStyleMode.TextAlign"), System.Drawing.ContentAlignment)
         Me.LabelThemeStyleMode.Visible = CType(resources.GetObject("LabelThemeStyleMode.Visible"), Boolean)
         '
-        'LabelGrachpic
+        'LabelGraphic
         '
-        Me.LabelGrachpic.AccessibleDescription = resources.GetString("LabelGrachpic.AccessibleDescription")
-        Me.LabelGrachpic.AccessibleName = resources.GetString("LabelGrachpic.AccessibleName")
-        Me.LabelGrachpic.Anchor = CType(resources.GetObject("LabelGrachpic.Anchor"), System.Windows.Forms.AnchorStyles)
-        Me.LabelGrachpic.AutoSize = CType(resources.GetObject("LabelGrachpic.AutoSize"), Boolean)
-        Me.LabelGrachpic.Dock = CType(resources.GetObject("LabelGrachpic.Dock"), System.Windows.Forms.DockStyle)
-        Me.LabelGrachpic.Enabled = CType(resources.GetObject("LabelGrachpic.Enabled"), Boolean)
-        Me.LabelGrachpic.Font = CType(resources.GetObject("LabelGrachpic.Font"), System.Drawing.Font)
-        Me.LabelGrachpic.Image = CType(resources.GetObject("LabelGrachpic.Image"), System.Drawing.Image)
-        Me.LabelGrachpic.ImageAlign = CType(resources.GetObject("LabelGrachpic.ImageAlign"), System.Drawing.ContentAlignment)
-        Me.LabelGrachpic.ImageIndex = CType(resources.GetObject("LabelGrachpic.ImageIndex"), Integer)
-        Me.LabelGrachpic.ImeMode = CType(resources.GetObject("LabelGrachpic.ImeMode"), System.Windows.Forms.ImeMode)
-        Me.LabelGrachpic.Location = CType(resources.GetObject("LabelGrachpic.Location"), System.Drawing.Point)
-        Me.LabelGrachpic.Name = "LabelGrachpic"
-        Me.LabelGrachpic.RightToLeft = CType(resources.GetObject("LabelGrachpic.RightToLeft"), System.Windows.Forms.RightToLeft)
-        Me.LabelGrachpic.Size = CType(resources.GetObject("LabelGrachpic.Size"), System.Drawing.Size)
-        Me.LabelGrachpic.TabIndex = CType(resources.GetObject("LabelGrachpic.TabIndex"), Integer)
-        Me.LabelGrachpic.Text = resources.GetString("LabelGrachpic.Text")
-        Me.LabelGrachpic.TextAlign = CType(resources.GetObject("LabelGrachpic.TextAlign"), System.Drawing.ContentAlignment)
-        Me.LabelGrachpic.Visible = CType(resources.GetObject("LabelGrachpic.Visible"), Boolean)
+        Me.LabelGraphic.AccessibleDescription = resources.GetString("LabelGraphic.AccessibleDescription")
+        Me.LabelGraphic.AccessibleName = resources.GetString("LabelGraphic.AccessibleName")
+        Me.LabelGraphic.Anchor = CType(resources.GetObject("LabelGraphic.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.LabelGraphic.AutoSize = CType(resources.GetObject("LabelGraphic.AutoSize"), Boolean)
+        Me.LabelGraphic.Dock = CType(resources.GetObject("LabelGraphic.Dock"), System.Windows.Forms.DockStyle)
+        Me.LabelGraphic.Enabled = CType(resources.GetObject("LabelGraphic.Enabled"), Boolean)
+        Me.LabelGraphic.Font = CType(resources.GetObject("LabelGraphic.Font"), System.Drawing.Font)
+        Me.LabelGraphic.Image = CType(resources.GetObject("LabelGraphic.Image"), System.Drawing.Image)
+        Me.LabelGraphic.ImageAlign = CType(resources.GetObject("LabelGraphic.ImageAlign"), System.Drawing.ContentAlignment)
+        Me.LabelGraphic.ImageIndex = CType(resources.GetObject("LabelGraphic.ImageIndex"), Integer)
+        Me.LabelGraphic.ImeMode = CType(resources.GetObject("LabelGraphic.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.LabelGraphic.Location = CType(resources.GetObject("LabelGraphic.Location"), System.Drawing.Point)
+        Me.LabelGraphic.Name = "LabelGraphic"
+        Me.LabelGraphic.RightToLeft = CType(resources.GetObject("LabelGraphic.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.LabelGraphic.Size = CType(resources.GetObject("LabelGraphic.Size"), System.Drawing.Size)
+        Me.LabelGraphic.TabIndex = CType(resources.GetObject("LabelGraphic.TabIndex"), Integer)
+        Me.LabelGraphic.Text = resources.GetString("LabelGraphic.Text")
+        Me.LabelGraphic.TextAlign = CType(resources.GetObject("LabelGraphic.TextAlign"), System.Drawing.ContentAlignment)
+        Me.LabelGraphic.Visible = CType(resources.GetObject("LabelGraphic.Visible"), Boolean)
         '
         'LabelThemeInfo
         '
@@ -181,31 +181,31 @@
         Me.LabelThemeInfo.TextAlign = CType(resources.GetObject("LabelThemeInfo.TextAlign"), System.Drawing.ContentAlignment)
         Me.LabelThemeInfo.Visible = CType(resources.GetObject("LabelThemeInfo.Visible"), Boolean)
         '
-        'TextBoxGrachpicValue
+        'TextBoxGraphicValue
         '
-        Me.TextBoxGrachpicValue.AccessibleDescription = resources.GetString("TextBoxGrachpicValue.AccessibleDescription")
-        Me.TextBoxGrachpicValue.AccessibleName = resources.GetString("TextBoxGrachpicValue.AccessibleName")
-        Me.TextBoxGrachpicValue.Anchor = CType(resources.GetObject("TextBoxGrachpicValue.Anchor"), System.Windows.Forms.AnchorStyles)
-        Me.TextBoxGrachpicValue.AutoSize = CType(resources.GetObject("TextBoxGrachpicValue.AutoSize"), Boolean)
-        Me.TextBoxGrachpicValue.BackColor = System.Drawing.Color.White
-        Me.TextBoxGrachpicValue.BackgroundImage = CType(resources.GetObject("TextBoxGrachpicValue.BackgroundImage"), System.Drawing.Image)
-        Me.TextBoxGrachpicValue.Dock = CType(resources.GetObject("TextBoxGrachpicValue.Dock"), System.Windows.Forms.DockStyle)
-        Me.TextBoxGrachpicValue.Enabled = CType(resources.GetObject("TextBoxGrachpicValue.Enabled"), Boolean)
-        Me.TextBoxGrachpicValue.Font = CType(resources.GetObject("TextBoxGrachpicValue.Font"), System.Drawing.Font)
-        Me.TextBoxGrachpicValue.ImeMode = CType(resources.GetObject("TextBoxGrachpicValue.ImeMode"), System.Windows.Forms.ImeMode)
-        Me.TextBoxGrachpicValue.Location = CType(resources.GetObject("TextBoxGrachpicValue.Location"), System.Drawing.Point)
-        Me.TextBoxGrachpicValue.MaxLength = CType(resources.GetObject("TextBoxGrachpicValue.MaxLength"), Integer)
-        Me.TextBoxGrachpicValue.Multiline = CType(resources.GetObject("TextBoxGrachpicValue.Multiline"), Boolean)
-        Me.TextBoxGrachpicValue.Name = "TextBoxGrachpicValue"
-        Me.TextBoxGrachpicValue.PasswordChar = CType(resources.GetObject("TextBoxGrachpicValue.PasswordChar"), Char)
-        Me.TextBoxGrachpicValue.RightToLeft = CType(resources.GetObject("TextBoxGrachpicValue.RightToLeft"), System.Windows.Forms.RightToLeft)
-        Me.TextBoxGrachpicValue.ScrollBars = CType(resources.GetObject("TextBoxGrachpicValue.ScrollBars"), System.Windows.Forms.ScrollBars)
-        Me.TextBoxGrachpicValue.Size = CType(resources.GetObject("TextBoxGrachpicValue.Size"), System.Drawing.Size)
-        Me.TextBoxGrachpicValue.TabIndex = CType(resources.GetObject("TextBoxGrachpicValue.TabIndex"), Integer)
-        Me.TextBoxGrachpicValue.Text = resources.GetString("TextBoxGrachpicValue.Text")
-        Me.TextBoxGrachpicValue.TextAlign = CType(resources.GetObject("TextBoxGrachpicValue.TextAlign"), System.Windows.Forms.HorizontalAlignment)
-        Me.TextBoxGrachpicValue.Visible = CType(resources.GetObject("TextBoxGrachpicValue.Visible"), Boolean)
-        Me.TextBoxGrachpicValue.WordWrap = CType(resources.GetObject("TextBoxGrachpicValue.WordWrap"), Boolean)
+        Me.TextBoxGraphicValue.AccessibleDescription = resources.GetString("TextBoxGraphicValue.AccessibleDescription")
+        Me.TextBoxGraphicValue.AccessibleName = resources.GetString("TextBoxGraphicValue.AccessibleName")
+        Me.TextBoxGraphicValue.Anchor = CType(resources.GetObject("TextBoxGraphicValue.Anchor"), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxGraphicValue.AutoSize = CType(resources.GetObject("TextBoxGraphicValue.AutoSize"), Boolean)
+        Me.TextBoxGraphicValue.BackColor = System.Drawing.Color.White
+        Me.TextBoxGraphicValue.BackgroundImage = CType(resources.GetObject("TextBoxGraphicValue.BackgroundImage"), System.Drawing.Image)
+        Me.TextBoxGraphicValue.Dock = CType(resources.GetObject("TextBoxGraphicValue.Dock"), System.Windows.Forms.DockStyle)
+        Me.TextBoxGraphicValue.Enabled = CType(resources.GetObject("TextBoxGraphicValue.Enabled"), Boolean)
+        Me.TextBoxGraphicValue.Font = CType(resources.GetObject("TextBoxGraphicValue.Font"), System.Drawing.Font)
+        Me.TextBoxGraphicValue.ImeMode = CType(resources.GetObject("TextBoxGraphicValue.ImeMode"), System.Windows.Forms.ImeMode)
+        Me.TextBoxGraphicValue.Location = CType(resources.GetObject("TextBoxGraphicValue.Location"), System.Drawing.Point)
+        Me.TextBoxGraphicValue.MaxLength = CType(resources.GetObject("TextBoxGraphicValue.MaxLength"), Integer)
+        Me.TextBoxGraphicValue.Multiline = CType(resources.GetObject("TextBoxGraphicValue.Multiline"), Boolean)
+        Me.TextBoxGraphicValue.Name = "TextBoxGraphicValue"
+        Me.TextBoxGraphicValue.PasswordChar = CType(resources.GetObject("TextBoxGraphicValue.PasswordChar"), Char)
+        Me.TextBoxGraphicValue.RightToLeft = CType(resources.GetObject("TextBoxGraphicValue.RightToLeft"), System.Windows.Forms.RightToLeft)
+        Me.TextBoxGraphicValue.ScrollBars = CType(resources.GetObject("TextBoxGraphicValue.ScrollBars"), System.Windows.Forms.ScrollBars)
+        Me.TextBoxGraphicValue.Size = CType(resources.GetObject("TextBoxGraphicValue.Size"), System.Drawing.Size)
+        Me.TextBoxGraphicValue.TabIndex = CType(resources.GetObject("TextBoxGraphicValue.TabIndex"), Integer)
+        Me.TextBoxGraphicValue.Text = resources.GetString("TextBoxGraphicValue.Text")
+        Me.TextBoxGraphicValue.TextAlign = CType(resources.GetObject("TextBoxGraphicValue.TextAlign"), System.Windows.Forms.HorizontalAlignment)
+        Me.TextBoxGraphicValue.Visible = CType(resources.GetObject("TextBoxGraphicValue.Visible"), Boolean)
+        Me.TextBoxGraphicValue.WordWrap = CType(resources.GetObject("TextBoxGraphicValue.WordWrap"), Boolean)
         '
         'TextBoxThemeStyleModeValue
         '
@@ -263,13 +263,13 @@
         Me.BackgroundImage = CType(resources.GetObject("$this.BackgroundImage"), System.Drawing.Image)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.TextBoxThemeStyleModeValue)
-        Me.Controls.Add(Me.TextBoxGrachpicValue)
+        Me.Controls.Add(Me.TextBoxGraphicValue)
         Me.Controls.Add(Me.LabelPreviewText)
         Me.Controls.Add(Me.PictureBoxPreview)
         Me.Controls.Add(Me.ComboBoxThemes)
         Me.Controls.Add(Me.LabelSelectTheme)
         Me.Controls.Add(Me.LabelThemeStyleMode)
-        Me.Controls.Add(Me.LabelGrachpic)
+        Me.Controls.Add(Me.LabelGraphic)
         Me.Description = resources.GetString("$this.Description")
         Me.DisplayName = resources.GetString("$this.DisplayName")
         Me.Enabled = CType(resources.GetObject("$this.Enabled"), Boolean)
@@ -288,10 +288,10 @@
     Friend WithEvents ComboBoxThemes As System.Windows.Forms.ComboBox
     Friend WithEvents PictureBoxPreview As System.Windows.Forms.PictureBox
     Friend WithEvents LabelPreviewText As System.Windows.Forms.Label
-    Friend WithEvents LabelGrachpic As System.Windows.Forms.Label
+    Friend WithEvents LabelGraphic As System.Windows.Forms.Label
     Friend WithEvents LabelThemeInfo As System.Windows.Forms.Label
     Friend WithEvents LabelThemeStyleMode As System.Windows.Forms.Label
-    Friend WithEvents TextBoxGrachpicValue As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxGraphicValue As System.Windows.Forms.TextBox
     Friend WithEvents TextBoxThemeStyleModeValue As System.Windows.Forms.TextBox
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
 End Class

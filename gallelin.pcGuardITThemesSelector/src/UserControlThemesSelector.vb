@@ -5,7 +5,7 @@ Public Class UserControlThemesSelector
     Inherits UserControlLibrary.UserControlTemplate
 
 
-    Private clsPewiewGuiTheme As UserControlLibrary.ClassUserControlStyle
+    Private clsPreviewGuiTheme As UserControlLibrary.ClassUserControlStyle
     Private colPreviewThemes As New Collection
     Friend bEnhancedGraphics As Boolean = True
 
@@ -39,7 +39,7 @@ Public Class UserControlThemesSelector
         If UserControlStyle.GraphicsMode = "user" Then
             Me.BackColor = UserControlStyle.ColorMiddle
             Me.ComboBoxThemes.BackColor = UserControlStyle.ColorMiddleLight
-            Me.TextBoxGrachpicValue.BackColor = UserControlStyle.ColorMiddleLight
+            Me.TextBoxGraphicValue.BackColor = UserControlStyle.ColorMiddleLight
             Me.TextBoxThemeStyleModeValue.BackColor = UserControlStyle.ColorMiddleLight
         End If
         Call LoadThemesIntoPreviewForm()
@@ -48,12 +48,12 @@ Public Class UserControlThemesSelector
 
     Private Function LoadThemesIntoPreviewForm()
 
-        ClassThemeLibrary.LoadGuiThemeIntoCollection(Application.StartupPath, colPreviewThemes, clsPewiewGuiTheme, "default.xml", True)
+        ClassThemeLibrary.LoadGuiThemeIntoCollection(Application.StartupPath, colPreviewThemes, clsPreviewGuiTheme, "default.xml", True)
 
-        ' The loop reuses the clsPewiewGuiTheme field, so it holds the last listed theme
+        ' The loop reuses the clsPreviewGuiTheme field, so it holds the last listed theme
         ' afterwards.
-        For Each clsPewiewGuiTheme In colPreviewThemes
-            Me.ComboBoxThemes.Items.Add(clsPewiewGuiTheme.ThemeName)
+        For Each clsPreviewGuiTheme In colPreviewThemes
+            Me.ComboBoxThemes.Items.Add(clsPreviewGuiTheme.ThemeName)
         Next
         ' Set only after the items are added, so a matching name is selected and
         ' SelectedValueChanged fills in the preview.
@@ -66,14 +66,14 @@ Public Class UserControlThemesSelector
             ' The combo text is used as the collection key; if any lookup fails, the preview and
             ' both value boxes keep their previous contents.
             PictureBoxPreview.Image = colPreviewThemes.Item(Me.ComboBoxThemes.Text).PreviewImage()
-            Me.TextBoxGrachpicValue.Text = LCase(colPreviewThemes.Item(Me.ComboBoxThemes.Text).EnhancedGraphics())
+            Me.TextBoxGraphicValue.Text = LCase(colPreviewThemes.Item(Me.ComboBoxThemes.Text).EnhancedGraphics())
             Me.TextBoxThemeStyleModeValue.Text = LCase(colPreviewThemes.Item(Me.ComboBoxThemes.Text).GraphicsMode())
         Catch
         End Try
 
     End Sub
 
-    Public Sub SaveNewDeaultThemeFromCombobox()
+    Public Sub SaveNewDefaultThemeFromCombobox()
 
         ClassThemeLibrary.SaveDefaultThemeIntoGuiDefFile(colPreviewThemes, Me.ComboBoxThemes.Text)
 
